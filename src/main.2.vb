@@ -1,0 +1,426 @@
+Imports Microsoft.VisualBasic.CompilerServices
+Imports System.Xml
+Imports System.IO
+
+
+Partial Public Class main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents dg As System.Windows.Forms.DataGridView
+    Friend WithEvents TabControl2 As System.Windows.Forms.TabControl
+    Friend WithEvents knj_full As MLKanjiTrainer.uc_kanji_full
+    Friend WithEvents menuAddInGroup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuDelFromGroup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel6 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents code As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents kana As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents translation As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents hint4 As uc_kanji_word
+    Friend WithEvents tslbNameEx As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents lbSetFilter As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents Uc_pzl_cont1 As MLKanjiTrainer.uc_pzl_cont
+
+    Public ml As MLClass
+    Public oDict As DictKanji
+    Private trn As trn_kanji, trn_word As trn_kanji_word, trn_paint As trn_kanji_paint
+    Public trn_chs As train_choose
+    Public Sub FilterSect()
+        Dim dr As DataRow = oDict.ds.Tables("param").Rows.Find("filter")
+        ' Any value other than "0" counts as an active filter and shows the label.
+        If dr.Item("val") = "0" Then
+            Me.lbSetFilter.Visible = False
+        Else
+            Me.lbSetFilter.Visible = True
+        End If
+
+        Dim i As Integer
+        If (Me.dg.CurrentRow Is Nothing) Then
+            i = 0
+        Else
+            i = Me.dg.CurrentRow.Index
+        End If
+        ' Rebinding resets the grid to the first row, so the old row index is saved first and
+        ' restored through the CurrencyManager of the same table.
+        Me.dg.DataSource = oDict.filtDt
+        Dim cm As CurrencyManager = Me.dg.BindingContext.Item(oDict.filtDt)
+        cm.Position = i
+
+        ' The status bar shows the filtered counts for kanji and for words, not the dictionary
+        ' totals.
+        Me.ToolStripStatusLabel2.Text = oDict.filtDt.Rows.Count
+        Me.ToolStripStatusLabel6.Text = oDict.filtDt_wrd.Rows.Count
+    End Sub
+    Private Sub ГруппыToolStripMenuItem_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Group add and remove work only on tab 5, which SelectTab(5, 0) opens as the kanji
+        ' dictionary.
+        If Me.TabControl1.SelectedIndex = 5 Then
+            Me.menuAddInGroup.Enabled = True
+            Me.menuDelFromGroup.Enabled = True
+        Else
+            Me.menuAddInGroup.Enabled = False
+            Me.menuDelFromGroup.Enabled = False
+        End If
+    End Sub
+    Public Sub ShowListKanji(ByVal dw As DataView)
+        ' frm is typed as Object, so these properties bind late. If a name is wrong, it fails only
+        ' at run time, when this line executes.
+        Dim frm As Object = New ListKanji()
+        frm.oDict = oDict
+        frm.text = ml.getElement("ListKanji", "0", "0").text
+        frm.ml = ml
+        frm.dw = dw
+        frm.ShowDialog(Me)
+    End Sub
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.ShowListKanji(trn.dw)
+    End Sub
+    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.ShowListKanji(trn_paint.dw)
+    End Sub
+    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.ShowListKanji(trn_chs.dw)
+    End Sub
+    Private Sub dg2_CurrentCellChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim ctrl As DataGridView = sender
+        If (Not (ctrl.CurrentRow Is Nothing)) Then
+            Dim code As Integer = ctrl.CurrentRow.Cells("code").Value
+            ' Tables(1) holds the words, as the word count in the About dialog shows. Find uses
+            ' the primary key, so the grid's "code" column must hold that key.
+            Dim dr As DataRow = oDict.ds.Tables(1).Rows.Find(code)
+            Dim i As Integer = (Me.trn_word.cur_word - 1)
+            Me.hint4.Kanji = dr.Item("Kanji").ToString
+            Me.hint4.kana = dr.Item("kana").ToString
+            Me.hint4.translation = dr.Item("Translation").ToString
+            Me.knj_full.Visible = True
+        End If
+    End Sub
+    Dim ex_index As Integer
+
+    Sub SelectTab(ByVal tab1 As Integer, ByVal tab2 As Integer)
+        Me.TabControl1.SelectedIndex = tab1
+        Me.TabControl2.SelectedIndex = tab2
+        ' On tab 6 the exercise name comes from the inner TabControl2, which holds three
+        ' exercises.
+        If tab1 = 6 Then
+            Me.tslbNameEx.Text = Me.TabControl2.SelectedTab.Text
+        Else
+            Me.tslbNameEx.Text = Me.TabControl1.SelectedTab.Text
+        End If
+        ' Tab pair flattened to one step index for the previous and next buttons: tabs 0 to 5 map
+        ' to 0 to 5, and (6, 0), (6, 1), (6, 2) map to 6, 7, 8. This only works while tab2 is 0
+        ' whenever tab1 is below 6.
+        ex_index = tab1 + tab2
+    End Sub
+
+    Private Sub cmListKanji_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SelectTab(0, 0)
+    End Sub
+
+    Private Sub cmExKanji_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SelectTab(1, 0)
+    End Sub
+
+    Private Sub cmExPaint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SelectTab(2, 0)
+    End Sub
+
+    Private Sub cmExChoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SelectTab(3, 0)
+    End Sub
+
+    Private Sub KanjisPuzzleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SelectTab(4, 0)
+    End Sub
+
+    Private Sub cmDictKanji_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SelectTab(5, 0)
+    End Sub
+
+    Private Sub cmListWord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SelectTab(6, 0)
+    End Sub
+
+    Private Sub cmExWord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SelectTab(6, 1)
+    End Sub
+
+    Private Sub cmDictWord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SelectTab(6, 2)
+    End Sub
+
+    Private Sub ToolStripButton2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.RefrDb()
+    End Sub
+
+    Private Sub ToolStripButton1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        Dim frm As Object = New frmChsSect
+        frm.oDict = Me.oDict
+        frm.ml = Me.ml
+        frm.mode = "Use"
+        frm.ShowDialog(Me)
+        ' ShowDialog is modal, so the filter is rebuilt from the choices made in the dialog before
+        ' RefrDb redraws.
+        oDict.SetFilter()
+        Me.RefrDb()
+    End Sub
+
+    Private Sub ToolStripLabel2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim frm As New AboutDict()
+        ' A dictionary file may omit any of these properties, so each one is copied only when
+        ' present.
+        If Not oDict.ds.ExtendedProperties("author") Is Nothing Then frm.Author = oDict.ds.ExtendedProperties("author")
+        If Not oDict.ds.ExtendedProperties("language") Is Nothing Then frm.TranslLang = oDict.ds.ExtendedProperties("language")
+        If Not oDict.ds.ExtendedProperties("version") Is Nothing Then frm.Version = oDict.ds.ExtendedProperties("version")
+        If Not oDict.ds.ExtendedProperties("description") Is Nothing Then frm.Description = oDict.ds.ExtendedProperties("description")
+        frm.KanjiCnt = oDict.ds.Tables(0).Rows.Count.ToString
+        frm.WordCnt = oDict.ds.Tables(1).Rows.Count.ToString
+        frm.Path = Me.trn.FileName
+        frm.ml = Me.ml
+        frm.ShowDialog()
+    End Sub
+
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' 8 is the last step, from SelectTab(6, 2).
+        If ex_index + 1 > 8 Then Exit Sub
+        ex_index = ex_index + 1
+
+
+        ' This reverses the flattening in SelectTab. Indices up to 6 go straight to TabControl1;
+        ' for example, 7 becomes SelectTab(6, 1).
+        If (ex_index - 6) < 1 Then
+            SelectTab(ex_index, 0)
+        Else
+            SelectTab(6, ex_index - 6)
+        End If
+
+    End Sub
+
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If ex_index - 1 < 0 Then Exit Sub
+        ex_index = ex_index - 1
+
+
+        If (ex_index - 6) < 1 Then
+            SelectTab(ex_index, 0)
+        Else
+            SelectTab(6, ex_index - 6)
+        End If
+
+    End Sub
+
+    Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.ShowListKanji(Me.Uc_pzl_cont1.trn.dw1)
+    End Sub
+
+    Private Sub Button4_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Uc_pzl_cont1.Hint()
+    End Sub
+
+    Private Sub RegisterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        trial("menu")
+    End Sub
+
+
+End Class
+
+
+Public Class MLClass
+    ''' <summary>
+    ''' These defaults stay in place unless the language file sets EnglishKeyboard or
+    ''' NationalKeyboard.
+    ''' </summary>
+    Public EnglishKeyboard As String = "00000409"
+    Public NationalKeyboard As String = "00000419"
+    Dim ds As DataSet = New DataSet
+    Public ds_lang As DataSet = New DataSet
+    Public ds_lang_en As DataSet = New DataSet
+    Public LangEng As String = ""
+    Public Lang As String = ""
+    Public tTitle As String = ""
+    Public tOn As String = ""
+    Public tKun As String = ""
+    Public tTransl As String = ""
+    Public tRight As String = ""
+    Public tNotFound As String = ""
+    Public tNotTyped As String = ""
+    Public tMiss As String = ""
+    Public tKana As String = ""
+
+    Public literal As String = ""
+    Public ja_on As String = ""
+    Public ja_kun As String = ""
+    Public meaning As String = ""
+    Public meaning_fr As String = ""
+    Public meaning_es As String = ""
+    Public meaning_pt As String = ""
+
+    Public ShowAll As String = ""
+    Public Kanji As String = ""
+    Public Kana As String = ""
+    Public English As String = ""
+    Public SecLang As String = ""
+
+    Public NotRightDict As String = ""
+    Public text01 As String = ""
+    Public text02 As String = ""
+    Public text03 As String = ""
+    Public text04 As String = ""
+    Public text05 As String = ""
+    Public text07 As String = ""
+    Public text08 As String = ""
+    Public text09 As String = ""
+    Public text10 As String = ""
+
+    Public langfile As String
+    Public Sub LoadLang()
+        ' All three files are read from the Lang folder under the program's base directory.
+        ' langfile must be set before this call.
+        ds.ReadXml(System.AppDomain.CurrentDomain.BaseDirectory & "Lang\" & Me.langfile)
+        ds_lang.ReadXml(System.AppDomain.CurrentDomain.BaseDirectory & "Lang\" & "langcode.xml")
+        ds_lang_en.ReadXml(System.AppDomain.CurrentDomain.BaseDirectory & "Lang\" & "langcode_en.xml")
+
+        tTitle = getElement("main", "result_test", "title").text
+        tOn = getElement("main", "result_test", "onread").text
+        tKun = getElement("main", "result_test", "kunread").text
+        tTransl = getElement("main", "result_test", "translation").text
+        tRight = getElement("main", "result_test", "right").text
+        tNotFound = getElement("main", "result_test", "not_found").text
+        tNotTyped = getElement("main", "result_test", "not_typed").text
+        tMiss = getElement("main", "result_test", "miss").text
+        tKana = getElement("main", "result_test", "kana").text
+
+        literal = getElement("KanjiList", "dg", "literal").text
+        ja_on = getElement("KanjiList", "dg", "ja_on").text
+        ja_kun = getElement("KanjiList", "dg", "ja_kun").text
+        meaning = getElement("KanjiList", "dg", "meaning").text
+        meaning_fr = getElement("KanjiList", "dg", "meaning_fr").text
+        meaning_es = getElement("KanjiList", "dg", "meaning_es").text
+        meaning_pt = getElement("KanjiList", "dg", "meaning_pt").text
+
+
+        ShowAll = getElement("WordList", "cbFilter", "0").text
+        Kanji = getElement("WordList", "cbFilter", "1").text
+        Kana = getElement("WordList", "cbFilter", "2").text
+        English = getElement("WordList", "cbFilter", "3").text
+        SecLang = getElement("WordList", "cbFilter", "4").text
+
+        NotRightDict = getElement("Common", "NotRightDict", "0").text
+        text01 = getElement("Common", "text01", "0").text
+        text02 = getElement("Common", "text02", "0").text
+        text03 = getElement("Common", "text03", "0").text
+        text04 = getElement("Common", "text04", "0").text
+        text05 = getElement("Common", "text05", "0").text
+        text07 = getElement("Common", "text07", "0").text
+        text08 = getElement("Common", "text08", "0").text
+        text10 = getElement("Common", "text10", "0").text
+
+        ' The language file stores a code name, and langcode.xml turns it into the hex_code stored
+        ' here.
+        If Not ds.ExtendedProperties("EnglishKeyboard") Is Nothing Then EnglishKeyboard = getLangCode(ds.ExtendedProperties("EnglishKeyboard"))
+        If Not ds.ExtendedProperties("NationalKeyboard") Is Nothing Then NationalKeyboard = getLangCode(ds.ExtendedProperties("NationalKeyboard"))
+
+
+    End Sub
+    Public Function getProp(ByVal name As String) As String
+        Dim ret As String = ""
+        If Not ds.ExtendedProperties(name) Is Nothing Then ret = ds.ExtendedProperties(name)
+        Return ret
+    End Function
+
+    Public Function getLangCode(ByVal str_code As String) As String
+        ' str_code goes into the filter text inside quotes, so it must not contain a single quote.
+        ' A code with no match leaves the array empty, and dr(0) then throws.
+        Dim dr As DataRow() = ds_lang.Tables(0).Select("str_code='" & str_code & "'")
+        Return dr(0).Item("hex_code")
+    End Function
+
+    Public Function getListElem(ByVal frm As String) As DataRow()
+        ' Rows whose element is '0' are left out.
+        Dim dr As DataRow() = ds.Tables(0).Select("element<>'0' and form='" & frm & "'")
+        Return dr
+    End Function
+    Public Sub setText(ByVal frm As String, ByRef cntrl As Control)
+        Dim Tlf As elem
+        Dim dr As DataRow
+        ' The key order is form, name, "0". With no matching row, the control keeps the text it
+        ' already has.
+        dr = ds.Tables(0).Rows.Find({frm, cntrl.Name, "0"})
+        If Not dr Is Nothing Then
+            cntrl.Text = dr.Item("text")
+        End If
+    End Sub
+    Public Sub setText(ByVal frm As String, ByRef menu As ToolStripMenuItem)
+        Dim Tlf As elem
+        Dim dr As DataRow
+        dr = ds.Tables(0).Rows.Find({frm, menu.Name, "0"})
+        If Not dr Is Nothing Then
+            menu.Text = dr.Item("text")
+        End If
+    End Sub
+    ''' <summary>
+    ''' When no row matches, the elem fields stay Nothing, and callers reading .text get Nothing.
+    ''' </summary>
+    Public Function getElement(ByVal frm As String, ByVal elem As String, ByVal subelem As String) As MLClass.elem
+        Dim Tlf As New elem
+        Dim dr As DataRow
+        dr = ds.Tables(0).Rows.Find({frm, elem, subelem})
+        If Not dr Is Nothing Then
+            Tlf.text = dr.Item("text")
+            Tlf.hint = dr.Item("hint")
+            Tlf.comment = dr.Item("comment")
+        End If
+        Return Tlf
+    End Function
+    Public Structure elem
+        Dim text As String
+        Dim hint As String
+        Dim comment As String
+    End Structure
+    ''' <summary>
+    ''' Children are translated before the control itself. Every nested level is reached, and each
+    ''' control is looked up under the same form key.
+    ''' </summary>
+    Public Sub setLangContrl(ByVal frm As String, ByVal cntrl As Control)
+        If cntrl.HasChildren = True Then
+            Dim i As Integer
+            For i = 0 To cntrl.Controls.Count - 1
+                setLangContrl(frm, cntrl.Controls(i))
+            Next
+        End If
+        setText(frm, cntrl)
+    End Sub
+    Public Sub setLangMenu(ByVal frm As String, ByVal menu As ToolStripMenuItem)
+
+        Dim i As Integer
+        For i = 0 To menu.DropDownItems.Count - 1
+            ' The type name is compared exactly, so separators, other item types and subclasses of
+            ' ToolStripMenuItem are not descended into.
+            If menu.DropDownItems(i).GetType().Name = "ToolStripMenuItem" Then
+                setLangMenu(frm, menu.DropDownItems(i))
+            End If
+        Next
+        setText(frm, menu)
+    End Sub
+    Public Sub setLangGrid(ByVal frm As String, ByVal dg As DataGridView)
+        Dim i As Integer
+        For i = 0 To dg.ColumnCount - 1
+            ' Unlike setText, a column with no entry has its header and tooltip overwritten with
+            ' Nothing.
+            dg.Columns(i).HeaderText = getElement(frm, dg.Name, dg.Columns(i).Name).text
+            dg.Columns(i).ToolTipText = getElement(frm, dg.Name, dg.Columns(i).Name).hint
+        Next
+    End Sub
+    Public Sub setLangMenuButton(ByVal frm As String, ByVal ts As ToolStrip)
+        Dim i As Integer
+        For i = 0 To ts.Items.Count - 1
+            ' Only plain ToolStripButton items are translated. They are keyed by the strip name
+            ' and then the item name.
+            If (ts.Items(i).GetType().Name = "ToolStripButton") Then
+                ts.Items(i).Text = getElement(frm, ts.Name, ts.Items(i).Name).text
+            End If
+        Next
+    End Sub
+End Class
