@@ -9,8 +9,9 @@ Partial Public Class main
         btnExPaintWrong.Visible = False
         btnExPaintCheck.Visible = True
         btnExPaintNext.Visible = True
-        ' The current item's result is saved with False before the next word replaces it.
-        trn_paint.SaveRes(False)
+        ' Right and Wrong both end here: the current item's result is saved before the next word
+        ' replaces it.
+        trn_paint.SaveRes(sender Is btnExPaintRight)
         TextBox1.Text = trn_paint.getWord()
         ' flagSave triggers one grid refresh. Clearing it keeps later clicks from refreshing
         ' again.
@@ -745,5 +746,245 @@ Partial Public Class main
 
     End Sub
 
+    Public LANG_NL As String
+    Public Declare Function LoadKeyboardLayout Lib "user32" Alias "LoadKeyboardLayoutA" (ByVal pwszKLID As String, ByVal flags As Integer) As Integer
+    Dim fExp As fExport
+    Dim fMem As frmMem
+    Dim oNoth As New uc_nothing, oNothPnt As New uc_nothing, oNothWrd As New uc_nothing
+    Dim oNothWrdChoice As New uc_nothing, oNothWrdPuzzle As New uc_nothing
+
+    Private Sub main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim ini As New IniFile(AppDomain.CurrentDomain.BaseDirectory + "app.ini")
+        ml = New MLClass
+        ml.langfile = ini.GetString("Common", "langfile", "english.xml")
+        ml.LoadLang()
+        Me.Text = ml.getElement(Me.Name, "0", "0").text
+        For Each c As Control In Me.Controls
+            ml.setLangContrl(Me.Name, c)
+        Next
+        For Each cms As ToolStrip In New ToolStrip() {MenuStrip1, cmsKanji, cmsWord, cmsTray}
+            For Each m As ToolStripMenuItem In cms.Items
+                ml.setLangMenu(Me.Name, m)
+            Next
+        Next
+        ml.setLangGrid(Me.Name, dg)
+        ml.setLangGrid(Me.Name, dg2)
+        ml.setLangGrid(Me.Name, dgListKanji)
+        ml.setLangGrid(Me.Name, dgListWord)
+        ml.setLangMenuButton(Me.Name, ts)
+        ToolStripStatusLabel1.Text = ml.getElement(Me.Name, "ToolStripStatusLabel1", "0").text
+        ToolStripStatusLabel5.Text = ml.getElement(Me.Name, "ToolStripStatusLabel5", "0").text
+        lbSetFilter.Text = ml.getElement(Me.Name, "lbSetFilter", "0").text
+        NotifyIcon1.Icon = Me.Icon
+
+        LANG_NL = ml.getLangCode(ini.GetString("Common", "nation_keyb", "ru"))
+        ' As in the dictionary editor: without the IME the boxes turn romaji into kana themselves.
+        If ini.GetString("Common", "ime", "false").ToLower = "false" Then
+            For Each tk As kana_type.TextKana In New kana_type.TextKana() {TextKana1, TextKana2, TextKana3}
+                tk.kana = True
+                tk.pRomaji = ini.GetString("Common", "input_kana", "0") <> "1"
+                tk.ImeMode = Windows.Forms.ImeMode.NoControl
+            Next
+            TextKana1.sw_katakana = True
+        Else
+            TextKana1.ImeMode = Windows.Forms.ImeMode.Katakana
+            TextKana2.ImeMode = Windows.Forms.ImeMode.Hiragana
+            TextKana3.ImeMode = Windows.Forms.ImeMode.Hiragana
+        End If
+
+        trn = New trn_kanji
+        trn_paint = New trn_kanji_paint
+        trn_word = New trn_kanji_word
+        trn_chs = New train_choose
+        TrMode(1)
+        PntMode(1)
+        WrdModeChoice(1)
+        WrdModePuzzle(1)
+        WrdMode(1)
+        Dim last As String = ini.GetString("Common", "lastdict", "")
+        If last <> "" AndAlso IO.File.Exists(last) Then InitTrain(last)
+        SelectTab(0, 0)
+    End Sub
+
+    ''' <summary>
+    ''' Loads the dictionary file and starts a round of every exercise with the app.ini settings.
+    ''' </summary>
+    Public Sub InitTrain(ByVal file As String)
+        Dim ini As New IniFile(AppDomain.CurrentDomain.BaseDirectory + "app.ini")
+        oDict = New DictKanji
+        oDict.CreateTable()
+        oDict.XmlToTable(file)
+        oDict.fontname = ini.GetString("Font", "fontname", "MS Mincho")
+        ini.WriteString("Common", "lastdict", file)
+        ToolStripLabel2.Text = IO.Path.GetFileNameWithoutExtension(file)
+
+        trn = New trn_kanji
+        trn.oDict = oDict
+        trn.ml = ml
+        trn.FileName = file
+        trn.cnt_init = ini.GetString("TestKanji", "kanji_count", "10")
+        trn.err_thr = ini.GetString("TestKanji", "error_thr", "25")
+        trn.e_plus = ini.GetString("TestKanji", "est_right", "5")
+        trn.e_minus = ini.GetString("TestKanji", "est_wrong", "6")
+        trn.thr_est = ini.GetString("TestKanji", "study_thr", "20")
+        TrMode(0)
+        trn.Init()
+        NextClick1()
+        hint1.Visible = False
+
+        trn_paint = New trn_kanji_paint
+        trn_paint.oDict = oDict
+        trn_paint.ml = ml
+        trn_paint.FileName = file
+        trn_paint.cnt_init = ini.GetString("TestPaint", "kanji_count", "10")
+        trn_paint.right_answ = ini.GetString("TestPaint", "est_right", "5")
+        trn_paint.wrong_answ = ini.GetString("TestPaint", "est_wrong", "6")
+        trn_paint.thr_est = ini.GetString("TestPaint", "study_thr", "20")
+        trn_paint.Init()
+        PntMode(0)
+        TextBox1.Text = trn_paint.getWord()
+        If TextBox1.Text = "-" Then PntMode(1)
+        DrwBox1.NewPict()
+        hint2.Visible = False
+
+        trn_chs = New train_choose
+        trn_chs.oDict = oDict
+        trn_chs.ml = ml
+        trn_chs.FileName = file
+        trn_chs.cnt_init = ini.GetString("Choice", "kanji_count", "20")
+        trn_chs.right_answ = ini.GetString("Choice", "est_right", "5")
+        trn_chs.wrong_answ = ini.GetString("Choice", "est_wrong", "6")
+        trn_chs.thr_est = ini.GetString("Choice", "study_thr", "10")
+        trn_chs.Init()
+        NextChoose()
+
+        Uc_pzl_cont1.oDict = oDict
+        Uc_pzl_cont1.ml = ml
+        Uc_pzl_cont1.SetFont(oDict.fontname)
+        Uc_pzl_cont1.InitTrain()
+
+        trn_word = New trn_kanji_word
+        trn_word.oDict = oDict
+        trn_word.ml = ml
+        trn_word.FileName = file
+        trn_word.cnt_init = ini.GetString("TestWord", "kanji_count", "20")
+        trn_word.right_answ = ini.GetString("TestWord", "est_right", "5")
+        trn_word.wrong_answ = ini.GetString("TestWord", "est_wrong", "6")
+        trn_word.thr_est = ini.GetString("TestWord", "study_thr", "20")
+        WrdMode(0)
+        trn_word.Init()
+        NextWord()
+        hint3.Visible = False
+
+        RefrGrid()
+        FilterSect()
+        dgListKanji.DataSource = oDict.filtDt
+        dgListWord.DataSource = oDict.filtDt_wrd
+    End Sub
+
+    Private Sub mnuOpenDict_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim odlg As New OpenFileDialog
+        odlg.InitialDirectory = AppDomain.CurrentDomain.BaseDirectory() + "dict"
+        odlg.Filter = "mkt files (*.mkt)|*.mkt|All files (*.*)|*.*"
+        If odlg.ShowDialog() = DialogResult.OK Then InitTrain(odlg.FileName)
+    End Sub
+
+    Private Sub mnuEditor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim f As New Form1
+        f.ml = ml
+        f.ShowDialog()
+        RefrDb()
+    End Sub
+
+    Private Sub btnExKanjiCheck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' As Button7_Click for words: the result is built before NextClick1 clears the inputs.
+        wb.DocumentText = trn.TestKanjiWB(TextKana1.Text, TextKana2.Text, TextBox2.Text)
+        wb.Visible = True
+        NextClick1()
+        If trn.flagSave Then RefrGrid() : trn.flagSave = False
+    End Sub
+
+    ''' <summary>
+    ''' Fills the kanji test's hint with the kanji just answered.
+    ''' </summary>
+    Sub setHint()
+        hint1.Kanji = trn.cur_kanji.a
+        hint1.onread = trn.cur_kanji.onread
+        hint1.kunread = trn.cur_kanji.kunread
+        hint1.Translation = trn.cur_kanji.translation
+        hint1.Visible = True
+    End Sub
+
+    Private Sub btnExPaintCheck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        hint2.Kanji = trn_paint.cur_kanji.c
+        hint2.onread = trn_paint.cur_kanji.onread
+        hint2.kunread = trn_paint.cur_kanji.kunread
+        hint2.Translation = trn_paint.cur_kanji.translation
+        hint2.Stroke = trn_paint.cur_kanji.stroke
+        hint2.Visible = True
+        btnExPaintCheck.Visible = False
+        btnExPaintNext.Visible = False
+        btnExPaintRight.Visible = True
+        btnExPaintWrong.Visible = True
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        DrwBox1.NewPict()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        DrwBox1.UndoStroke()
+    End Sub
+
+    Private Sub Uc_kanji_choice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim uc As uc_kanji_choice = sender
+        ' A wrong card turns red, and the right one is shown either way before the next word.
+        If Not trn_chs.Check(uc.Num) Then uc.BackColor = Color.LightSalmon
+        Button14_Click(sender, e)
+        Refresh()
+        Threading.Thread.Sleep(1000)
+        NextChoose()
+    End Sub
+
+    Private Sub main_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If WindowState <> FormWindowState.Minimized Then Exit Sub
+        Dim ini As New IniFile(AppDomain.CurrentDomain.BaseDirectory + "app.ini")
+        Hide()
+        NotifyIcon1.Visible = True
+        If ini.GetString("FlashCard", "show", "true").ToLower = "true" AndAlso Not oDict Is Nothing Then
+            fMem = New frmMem
+            fMem.ml = ml
+            fMem.oDict = oDict
+            fMem.Show()
+        End If
+        If ini.GetString("Common", "activation", "false").ToLower = "true" Then
+            Timer1.Interval = ini.GetString("Common", "activation_min", "30") * 60000
+            Timer1.Start()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Brings the window back from the tray.
+    ''' </summary>
+    Public Sub Open()
+        Timer1.Stop()
+        NotifyIcon1.Visible = False
+        Show()
+        WindowState = FormWindowState.Normal
+        Activate()
+    End Sub
+
+    Public Sub Shutdown()
+        NotifyIcon1.Visible = False
+        Close()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the registration dialog of the trial library.
+    ''' </summary>
+    Sub trial(ByVal mode As String)
+        Dim f As New SoftwareLocker.RegisterForm
+        f.ShowDialog(Me)
+    End Sub
 
 End Class

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class PaintBox
+Partial Class DrwBox
     Inherits System.Windows.Forms.UserControl
 
     'UserControl переопределяет метод Dispose для очистки списка компонентов.
@@ -19,7 +19,7 @@ Partial Class PaintBox
     'Не изменяйте ее в редакторе исходного кода.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(PaintBox))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(DrwBox))
         Me.Pict = New System.Windows.Forms.PictureBox
         Me.Imgs = New System.Windows.Forms.ImageList
         Me.Imgs2 = New System.Windows.Forms.ImageList
@@ -41,12 +41,12 @@ Partial Class PaintBox
         Me.Imgs2.ImageSize = New System.Drawing.Size(256, 128)
         Me.Imgs2.Images.Clear()
         '
-        'PaintBox
+        'DrwBox
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
         Me.Controls.Add(Me.Pict)
-        Me.Name = "PaintBox"
+        Me.Name = "DrwBox"
         Me.Size = New System.Drawing.Size(72, 72)
         Me.ResumeLayout(False)
 

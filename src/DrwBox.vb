@@ -2,7 +2,7 @@
 ''' Drawing pad. Strokes live in arrStroke(1..cntStroke), and slot 0 is unused. The bitmap is always
 ''' rebuilt from the strokes, so undo only needs to lower cntStroke.
 ''' </summary>
-Public Class PaintBox
+Public Class DrwBox
 
     Private msUp = True
     Private img As Bitmap
@@ -267,6 +267,22 @@ Public Class PaintBox
             pt(i).Y = (pt(i - 1).Y + pt(i).Y + pt(i + 1).Y) / 3
         Next
 
+    End Sub
+
+    ' TODO skeleton
+    Public Property BackImage As String
+    Public Property ColorBrush As Color
+    Public Property Gradient As Boolean
+    Public Property dotPause As Integer
+    Public Property strokePause As Integer
+    Public Sub draw()
+    End Sub
+    Public Function EncodeKanji() As String
+        Return ""
+    End Function
+    Public Sub DecodeKanji(ByVal s As String)
+    End Sub
+    Private Sub Pict_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
     End Sub
 
 End Class
