@@ -430,6 +430,7 @@ Partial Class main
         Me.tpExChoice.Text = "Choice"
         Me.Uc_kanji_choice1.Location = New System.Drawing.Point(10, 10)
         Me.Uc_kanji_choice1.Name = "Uc_kanji_choice1"
+        Me.Uc_kanji_choice1.Num = -1
         Me.Uc_kanji_choice1.Size = New System.Drawing.Size(160, 220)
         Me.gbExChoice.Controls.AddRange(New System.Windows.Forms.Control() {Me.Uc_kanji_choice2, Me.Uc_kanji_choice3, Me.Uc_kanji_choice4, Me.Uc_kanji_choice5, Me.Uc_kanji_choice6})
         Me.gbExChoice.Location = New System.Drawing.Point(10, 240)
