@@ -288,6 +288,7 @@ Partial Class main
         Me.dgListKanji.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgListKanji.Name = "dgListKanji"
         Me.dgListKanji.ReadOnly = True
+        Me.dgListKanji.RowTemplate.Height = 32
         Me.lkanji.DataPropertyName = "kanji"
         Me.lkanji.Name = "kanji"
         Me.lonread.DataPropertyName = "onread"
@@ -495,6 +496,7 @@ Partial Class main
         Me.dg.Location = New System.Drawing.Point(5, 5)
         Me.dg.Name = "dg"
         Me.dg.ReadOnly = True
+        Me.dg.RowTemplate.Height = 28
         Me.dg.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dg.Size = New System.Drawing.Size(560, 520)
         Me.code1.DataPropertyName = "code"
@@ -597,6 +599,7 @@ Partial Class main
         Me.dgListWord.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgListWord.Name = "dgListWord"
         Me.dgListWord.ReadOnly = True
+        Me.dgListWord.RowTemplate.Height = 32
         Me.lwkanji.DataPropertyName = "kanji"
         Me.lwkanji.Name = "kanji"
         Me.lwkanji.Width = 150
@@ -670,6 +673,7 @@ Partial Class main
         Me.dg2.Location = New System.Drawing.Point(5, 5)
         Me.dg2.Name = "dg2"
         Me.dg2.ReadOnly = True
+        Me.dg2.RowTemplate.Height = 28
         Me.dg2.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dg2.Size = New System.Drawing.Size(540, 500)
         Me.code.DataPropertyName = "code"

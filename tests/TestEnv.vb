@@ -28,4 +28,22 @@ Public Module TestEnv
         If dict <> "" Then f.InitTrain(dict)
         Return f
     End Function
+
+    ''' <summary>
+    ''' Runs act on the first open form of type T as soon as it shows, so a test can answer a modal
+    ''' dialog that the program opens with ShowDialog.
+    ''' </summary>
+    Public Sub OnDialog(Of T As Form)(ByVal act As Action(Of T))
+        Dim tm As New Timer With {.Interval = 50}
+        AddHandler tm.Tick, Sub()
+                                For Each frm As Form In Application.OpenForms
+                                    If TypeOf frm Is T AndAlso frm.Visible Then
+                                        tm.Stop()
+                                        act(CType(frm, T))
+                                        Exit For
+                                    End If
+                                Next
+                            End Sub
+        tm.Start()
+    End Sub
 End Module

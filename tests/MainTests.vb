@@ -1,0 +1,75 @@
+Public Class MainTests
+    <Fact>
+    Public Sub OpeningADictionaryFillsTheGridsAndCounts()
+        Dim f As main = TestEnv.NewMain("")
+        Assert.NotNull(f.tpExKanji.Controls("TrainNothing"))
+        Assert.NotNull(f.tpExChoice.Controls("WordNothingChoice"))
+        f.InitTrain(TestEnv.TempCopy("sample.mkt"))
+        Assert.Equal("8", f.ToolStripStatusLabel2.Text)
+        Assert.Equal("6", f.ToolStripStatusLabel6.Text)
+        Assert.Equal(8, f.dg.Rows.Count)
+        Assert.Equal(6, f.dg2.Rows.Count)
+        Assert.Null(f.tpExChoice.Controls("WordNothingChoice"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub NewGroupFromTheGroupsMenuIsSavedAndFiltersTheKanji()
+        Dim file As String = TestEnv.TempCopy("sample.mkt")
+        Dim f As main = TestEnv.NewMain(file)
+        TestEnv.OnDialog(Of frmSect)(Sub(s)
+                                         TestEnv.OnDialog(Of EditSection)(Sub(ed)
+                                                                              ed.TextBox1.Text = "nature"
+                                                                              ed.btnOk.PerformClick()
+                                                                          End Sub)
+                                         s.tsbAdd.PerformClick()
+                                         s.Close()
+                                     End Sub)
+        f.СписокГруппToolStripMenuItem.PerformClick()
+        Dim d As New DictKanji
+        d.XmlToTable(file)
+        Assert.Equal(1, d.ds.Tables("section").Select("name='nature'").Length)
+
+        ' The first two kanji go into the new group, then the filter keeps only them.
+        f.SelectTab(5, 0)
+        f.dg.Rows(0).Selected = True
+        f.dg.Rows(1).Selected = True
+        TestEnv.OnDialog(Of frmChsSect)(Sub(c)
+                                            c.CheckedListBox1.SetItemChecked(c.CheckedListBox1.Items.IndexOf("nature"), True)
+                                            c.btnOk.PerformClick()
+                                        End Sub)
+        f.menuAddInGroup.PerformClick()
+        TestEnv.OnDialog(Of frmChsSect)(Sub(c)
+                                            c.chUseAllWord.Checked = False
+                                            c.CheckedListBox1.SetItemChecked(c.CheckedListBox1.Items.IndexOf("nature"), True)
+                                            c.btnOk.PerformClick()
+                                        End Sub)
+        f.Button15.PerformClick()
+        Assert.Equal("2", f.ToolStripStatusLabel2.Text)
+        Assert.True(f.lbSetFilter.Visible)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ExcludeAndResetChangeTheScoresOfTheSelectedKanji()
+        Dim file As String = TestEnv.TempCopy("sample.mkt")
+        Dim f As main = TestEnv.NewMain(file)
+        f.SelectTab(5, 0)
+        f.dg.ClearSelection()
+        f.dg.Rows(2).Selected = True
+        f.ИсключитьИзОбученияToolStripMenuItem.PerformClick()
+        Dim d As New DictKanji
+        d.XmlToTable(file)
+        Dim r As DataRow = d.ds.Tables(0).Select("kanji='火'")(0)
+        Assert.Equal(21, r("est1"))
+        Assert.Equal(11, r("est5"))
+        f.dg.ClearSelection()
+        f.dg.Rows(2).Selected = True
+        f.ОбнулитьСтатистикуОценка5ToolStripMenuItem.PerformClick()
+        d.XmlToTable(file)
+        r = d.ds.Tables(0).Select("kanji='火'")(0)
+        Assert.Equal(0, r("est5"))
+        Assert.Equal(21, r("est1"))
+        f.Close()
+    End Sub
+End Class
