@@ -1,9 +1,154 @@
-' TODO skeleton
+Imports System.IO
+
 Public Class foptions
     Public ml As MLClass
 
     Public Sub New()
         InitializeComponent()
+    End Sub
+
+    ''' <summary>
+    ''' The text boxes and check boxes with their app.ini section and key, three items each.
+    ''' </summary>
+    Private Function Fields() As Object()
+        Return New Object() {"Common", "ime", chUseIme, "Common", "autoswitch", chAutoSwith, _
+            "Common", "activation", chActApp01, "Common", "activation_min", TextBox1, _
+            "Common", "dot_pause", TextBox24, "Common", "stroke_pause", TextBox25, "Common", "gradient", chGrad, _
+            "FlashCard", "show", chShow, "FlashCard", "interval", TextBox23, _
+            "TestKanji", "kanji_count", TextBox2, "TestKanji", "error_thr", TextBox6, "TestKanji", "est_right", TextBox3, _
+            "TestKanji", "est_wrong", TextBox4, "TestKanji", "study_thr", TextBox5, _
+            "TestPaint", "kanji_count", TextBox7, "TestPaint", "est_right", TextBox10, _
+            "TestPaint", "est_wrong", TextBox9, "TestPaint", "study_thr", TextBox8, _
+            "Choice", "kanji_count", TextBox22, "Choice", "est_right", TextBox21, _
+            "Choice", "est_wrong", TextBox17, "Choice", "study_thr", TextBox16, _
+            "Choice", "q_onkun", lbOnKunQ, "Choice", "q_kanji", lbKanjiQ, "Choice", "q_transl", lbTranslQ, _
+            "Choice", "a_onkun", lbOnKunA, "Choice", "a_kanji", lbKanjiA, "Choice", "a_transl", lbTranslA, _
+            "Puzzle", "kanji_count", TextBox26, "Puzzle", "est_right", TextBox29, _
+            "Puzzle", "est_wrong", TextBox28, "Puzzle", "study_thr", TextBox27, _
+            "TestWord", "kanji_count", TextBox11, "TestWord", "est_right", TextBox14, _
+            "TestWord", "est_wrong", TextBox13, "TestWord", "study_thr", TextBox12}
+    End Function
+
+    Private Sub foptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim ini As New IniFile(AppDomain.CurrentDomain.BaseDirectory + "app.ini")
+        Text = ml.getElement(Name, "0", "0").text
+        For Each c As Control In Controls
+            ml.setLangContrl(Name, c)
+        Next
+        For Each n As TreeNode In tv1.Nodes
+            n.Text = ml.getElement(Name, "tv1", n.Name).text
+            For Each n2 As TreeNode In n.Nodes
+                n2.Text = ml.getElement(Name, "tv1", n2.Name).text
+            Next
+        Next
+        Label1.Text = "" : Label2.Text = "" : Label3.Text = ""
+
+        ' The designer's values are the defaults of missing keys.
+        Dim f As Object() = Fields()
+        For i As Integer = 0 To f.Length - 1 Step 3
+            If TypeOf f(i + 2) Is CheckBox Then
+                f(i + 2).Checked = ini.GetString(f(i), f(i + 1), LCase(f(i + 2).Checked)).ToLower = "true"
+            Else
+                f(i + 2).Text = ini.GetString(f(i), f(i + 1), f(i + 2).Text)
+            End If
+        Next
+        RadioButton2.Checked = ini.GetString("Common", "input_kana", "0") = "1"
+        TextBox15.BackColor = Color.FromArgb(ini.GetString("Common", "color", TextBox15.BackColor.ToArgb))
+        TrackBar1.Value = ini.GetString("FlashCard", "opacity", TrackBar1.Value)
+        SetPict(PictureBox2, ini.GetString("Common", "backimage", ""))
+        SetPict(PictureBox1, ini.GetString("FlashCard", "backimage", ""))
+
+        For Each s As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory + "Lang", "*.xml")
+            If Not Path.GetFileName(s).StartsWith("langcode") Then ComboBox5.Items.Add(Path.GetFileName(s))
+        Next
+        ComboBox5.SelectedItem = ini.GetString("Common", "langfile", "english.xml")
+        SetKeyb(ComboBox4, ini.GetString("Common", "engl_keyb", "en-us"))
+        SetKeyb(ComboBox3, ini.GetString("Common", "nation_keyb", "ru"))
+
+        For Each ff As FontFamily In New Drawing.Text.InstalledFontCollection().Families
+            ComboBox2.Items.Add(ff.Name)
+        Next
+        ' A font that is not installed stays the choice until another is picked.
+        Dim fn As String = ini.GetString("Font", "fontname", "MS Mincho")
+        If Not ComboBox2.Items.Contains(fn) Then ComboBox2.Items.Add(fn)
+        ComboBox2.SelectedItem = fn
+        tv1.SelectedNode = tv1.Nodes(0)
+    End Sub
+
+    ''' <summary>
+    ''' Lists the keyboards of langcode.xml by name; the value is the code name that app.ini keeps.
+    ''' </summary>
+    Private Sub SetKeyb(ByVal cb As ComboBox, ByVal code As String)
+        cb.DisplayMember = "name"
+        cb.ValueMember = "str_code"
+        cb.DataSource = New DataView(ml.ds_lang.Tables(0))
+        cb.SelectedValue = code
+    End Sub
+
+    ''' <summary>
+    ''' The picture's path is kept in Tag; an empty path shows nothing.
+    ''' </summary>
+    Private Sub SetPict(ByVal pb As PictureBox, ByVal file As String)
+        pb.Tag = file
+        If IO.File.Exists(file) Then pb.BackgroundImage = Image.FromFile(file)
+    End Sub
+
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        Dim ini As New IniFile(AppDomain.CurrentDomain.BaseDirectory + "app.ini")
+        Dim f As Object() = Fields()
+        For i As Integer = 0 To f.Length - 1 Step 3
+            If TypeOf f(i + 2) Is CheckBox Then
+                ini.WriteString(f(i), f(i + 1), LCase(f(i + 2).Checked))
+            Else
+                ini.WriteString(f(i), f(i + 1), f(i + 2).Text)
+            End If
+        Next
+        ini.WriteString("Common", "langfile", ComboBox5.Text)
+        ini.WriteString("Common", "engl_keyb", ComboBox4.SelectedValue)
+        ini.WriteString("Common", "nation_keyb", ComboBox3.SelectedValue)
+        ini.WriteString("Common", "input_kana", IIf(RadioButton2.Checked, "1", "0"))
+        ini.WriteString("Common", "color", TextBox15.BackColor.ToArgb)
+        ini.WriteString("Common", "backimage", PictureBox2.Tag)
+        ini.WriteString("Font", "fontname", ComboBox2.Text)
+        ini.WriteString("FlashCard", "opacity", TrackBar1.Value)
+        ini.WriteString("FlashCard", "backimage", PictureBox1.Tag)
+        Close()
+    End Sub
+
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+        Close()
+    End Sub
+
+    ''' <summary>
+    ''' Each tree node shows the page of tp with the same text.
+    ''' </summary>
+    Private Sub tv1_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tv1.AfterSelect
+        For Each pg As TabPage In tp.TabPages
+            If pg.Text = e.Node.Text Then tp.SelectedTab = pg
+        Next
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        ColorDialog1.Color = TextBox15.BackColor
+        If ColorDialog1.ShowDialog() = DialogResult.OK Then TextBox15.BackColor = ColorDialog1.Color
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click, Button2.Click
+        Dim dlg As New OpenFileDialog
+        dlg.Filter = "Images|*.png;*.jpg;*.jpeg;*.bmp;*.gif|All files (*.*)|*.*"
+        If dlg.ShowDialog() = DialogResult.OK Then SetPict(IIf(sender Is Button1, PictureBox1, PictureBox2), dlg.FileName)
+    End Sub
+
+    Private Sub TrackBar1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar1.ValueChanged
+        Label29.Text = TrackBar1.Value & " %"
+    End Sub
+
+    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
+        Label26.Font = New Font(ComboBox2.Text, Label26.Font.Size)
+    End Sub
+
+    Private Sub chActApp01_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chActApp01.CheckedChanged
+        TextBox1.ReadOnly = Not chActApp01.Checked
     End Sub
 
     Friend WithEvents tp As System.Windows.Forms.TabControl
