@@ -22,6 +22,11 @@ Public Class DrwBox
 
     Public Sub New()
         InitializeComponent()
+        ' Blank placeholders at the indexes read below: Imgs 0 and 1, Imgs2 0 and 2.
+        For i As Integer = 0 To 2
+            Imgs.Images.Add(Blank(128, 128))
+            Imgs2.Images.Add(Blank(256, 128))
+        Next
         AddHandler Pict.MouseMove, AddressOf Pict_MouseMove
     End Sub
 
@@ -78,8 +83,10 @@ Public Class DrwBox
             Me.Width = 136 * kof
             Pict.Width = 128 * kof
         End If
+        Pict.Height = 64 * kof
 
         grph = Graphics.FromImage(img)
+        If imgBack IsNot Nothing Then grph.DrawImage(imgBack, 0, 0, img.Width, img.Height)
         Pict.Image = img
 
 
@@ -185,8 +192,8 @@ Public Class DrwBox
     End Sub
 
     ''' <summary>
-    ''' Mode 0 redraws at once. Any other mode replays the strokes, pausing 300 ms before each
-    ''' stroke and 50 ms per segment on the UI thread, so Refresh is needed to show each step.
+    ''' Mode 0 redraws at once. Any other mode replays the strokes, pausing strokePause ms before
+    ''' each stroke and dotPause ms per segment on the UI thread, so Refresh shows each step.
     ''' </summary>
     Public Sub RefreshPict(ByVal mode As Byte)
         Dim i As Integer
@@ -204,20 +211,22 @@ Public Class DrwBox
             Me.Width = 136 * kof
             Pict.Width = 128 * kof
         End If
+        Pict.Height = 64 * kof
 
         grph = Graphics.FromImage(img)
+        If imgBack IsNot Nothing Then grph.DrawImage(imgBack, 0, 0, img.Width, img.Height)
         Pict.Image = img
         If mode <> 0 Then Pict.Refresh()
 
         For i = 1 To cntStroke
             arrP = arrStroke(i)
-            If mode <> 0 Then Threading.Thread.Sleep(300)
+            If mode <> 0 Then Threading.Thread.Sleep(strokePause)
             ' Segments join consecutive points, so a one-point stroke draws nothing.
             For j = 1 To UBound(arrP)
-                grph.DrawLine(New Pen(Color.Red, 4), arrP(j - 1).X, arrP(j - 1).Y, arrP(j).X, arrP(j).Y)
+                grph.DrawLine(New Pen(PenColor(j, UBound(arrP)), 4), arrP(j - 1).X, arrP(j - 1).Y, arrP(j).X, arrP(j).Y)
                 If mode <> 0 Then
                     Pict.Image = img
-                    Threading.Thread.Sleep(50)
+                    Threading.Thread.Sleep(dotPause)
                     Pict.Refresh()
                 End If
             Next
@@ -232,6 +241,7 @@ Public Class DrwBox
         xx = e.X
         yy = e.Y
         cntPnt = 0
+        arrPnt = New Point() {e.Location}
     End Sub
 
     Private Sub Pict_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Pict.MouseUp
@@ -269,20 +279,104 @@ Public Class DrwBox
 
     End Sub
 
-    ' TODO skeleton
-    Public Property BackImage As String
-    Public Property ColorBrush As Color
-    Public Property Gradient As Boolean
-    Public Property dotPause As Integer
-    Public Property strokePause As Integer
-    Public Sub draw()
-    End Sub
-    Public Function EncodeKanji() As String
-        Return ""
+    Private imgBack As Image
+    Private fileBack As String = ""
+
+    ''' <summary>
+    ''' A picture file drawn under the strokes; empty keeps the blank placeholder.
+    ''' </summary>
+    Public Property BackImage() As String
+        Get
+            Return fileBack
+        End Get
+        Set(ByVal Value As String)
+            fileBack = Value
+            If Value = "" Then imgBack = Nothing Else imgBack = Image.FromFile(Value)
+        End Set
+    End Property
+
+    Public Property ColorBrush As Color = Color.Red
+    Public Property Gradient As Boolean = False
+    Public Property dotPause As Integer = 50
+    Public Property strokePause As Integer = 300
+
+    ''' <summary>
+    ''' With Gradient the stroke fades from ColorBrush towards white, up to 60% at its last segment.
+    ''' </summary>
+    Private Function PenColor(ByVal j As Integer, ByVal n As Integer) As Color
+        If Not Gradient Then Return ColorBrush
+        Dim k As Double = 0.6 * j / n
+        Return Color.FromArgb(ColorBrush.R + (255 - ColorBrush.R) * k, ColorBrush.G + (255 - ColorBrush.G) * k, ColorBrush.B + (255 - ColorBrush.B) * k)
     End Function
-    Public Sub DecodeKanji(ByVal s As String)
+
+    Private Function Blank(ByVal w As Integer, ByVal h As Integer) As Bitmap
+        Dim b As New Bitmap(w, h)
+        Graphics.FromImage(b).Clear(Color.White)
+        Return b
+    End Function
+
+    ''' <summary>
+    ''' Replays the strokes one by one.
+    ''' </summary>
+    Public Sub draw()
+        Call RefreshPict(1)
     End Sub
+
+    ''' <summary>
+    ''' The strokes in Save's byte layout as Base64; no strokes give "".
+    ''' </summary>
+    Public Function EncodeKanji() As String
+        Dim b As New List(Of Byte)
+        Dim arrP() As Point
+
+        If cntStroke = 0 Then Return ""
+        b.Add(cntStroke)
+        For i As Integer = 1 To cntStroke
+            arrP = arrStroke(i)
+            b.Add(UBound(arrP))
+            For Each p As Point In arrP
+                b.Add(p.X)
+                b.Add(p.Y)
+            Next
+        Next
+        Return Convert.ToBase64String(b.ToArray)
+    End Function
+
+    ''' <summary>
+    ''' Reads EncodeKanji's text into the stroke list; RefreshPict shows it.
+    ''' </summary>
+    Public Sub DecodeKanji(ByVal s As String)
+        Dim b() As Byte = Convert.FromBase64String(s)
+        Dim k As Integer = 1
+
+        cntStroke = b(0)
+        ReDim arrStroke(cntStroke)
+        For i As Integer = 1 To cntStroke
+            Dim arrP(b(k)) As Point
+            k = k + 1
+            For j As Integer = 0 To UBound(arrP)
+                arrP(j) = New Point(b(k), b(k + 1))
+                k = k + 2
+            Next
+            arrStroke(i) = arrP
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' While the button is down in mode 1, adds the point (kept inside the pad, so it fits a byte)
+    ''' and draws the segment from the last one.
+    ''' </summary>
     Private Sub Pict_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If msUp Or modeDrw <> 1 Then Exit Sub
+        Dim p As New Point(Math.Min(Math.Max(e.X, 0), Pict.Width - 1), Math.Min(Math.Max(e.Y, 0), Pict.Height - 1))
+
+        cntPnt = cntPnt + 1
+        ReDim Preserve arrPnt(cntPnt)
+        arrPnt(cntPnt) = p
+        grph.DrawLine(New Pen(ColorBrush, 4), xx, yy, p.X, p.Y)
+        xx = p.X
+        yy = p.Y
+        Pict.Refresh()
     End Sub
 
 End Class
