@@ -1,3 +1,5 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Shared setup. The test AppDomain's base directory lacks the trailing separator that an exe's
 ''' has and that the program's "BaseDirectory + file" paths expect, so it is added here (Mono).
