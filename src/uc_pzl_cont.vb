@@ -76,6 +76,7 @@ Public Class uc_pzl_cont
                             mfrm.WrdModePuzzle(1)
                         End If
                     Else
+                        trn.SaveDictEst()
                         trn.getList()
                         cnt_answ = 0
                         mfrm.WrdModePuzzle(0)
