@@ -74,7 +74,7 @@ Partial Class main
         Me.Button16 = New System.Windows.Forms.Button()
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.hint1 = New MLKanjiTrainer.uc_kanji_full()
-        Me.wb = New System.Windows.Forms.WebBrowser()
+        Me.wb = New HtmlView.HtmlBox()
         Me.tpExPaint = New System.Windows.Forms.TabPage()
         Me.lbExPaintTransl = New System.Windows.Forms.Label()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
@@ -153,7 +153,7 @@ Partial Class main
         Me.btnExWordNext = New System.Windows.Forms.Button()
         Me.Button8 = New System.Windows.Forms.Button()
         Me.hint3 = New MLKanjiTrainer.uc_kanji_word()
-        Me.wb2 = New System.Windows.Forms.WebBrowser()
+        Me.wb2 = New HtmlView.HtmlBox()
         Me.tpDictWord = New System.Windows.Forms.TabPage()
         Me.dg2 = New System.Windows.Forms.DataGridView()
         Me.code = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -879,7 +879,7 @@ Partial Class main
     Friend WithEvents Button16 As System.Windows.Forms.Button
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents hint1 As MLKanjiTrainer.uc_kanji_full
-    Friend WithEvents wb As System.Windows.Forms.WebBrowser
+    Friend WithEvents wb As HtmlView.HtmlBox
     Friend WithEvents tpExPaint As System.Windows.Forms.TabPage
     Friend WithEvents lbExPaintTransl As System.Windows.Forms.Label
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
@@ -954,7 +954,7 @@ Partial Class main
     Friend WithEvents btnExWordNext As System.Windows.Forms.Button
     Friend WithEvents Button8 As System.Windows.Forms.Button
     Friend WithEvents hint3 As MLKanjiTrainer.uc_kanji_word
-    Friend WithEvents wb2 As System.Windows.Forms.WebBrowser
+    Friend WithEvents wb2 As HtmlView.HtmlBox
     Friend WithEvents tpDictWord As System.Windows.Forms.TabPage
     Friend WithEvents dg2 As System.Windows.Forms.DataGridView
     Friend WithEvents kanji2 As System.Windows.Forms.DataGridViewTextBoxColumn

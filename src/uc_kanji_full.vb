@@ -2,6 +2,12 @@
 ''' Shows a kanji with its readings, translation, description and stroke drawing.
 ''' </summary>
 Public Class uc_kanji_full
+    Public Sub New()
+        InitializeComponent()
+        ' An empty pad until a stroke is set.
+        DrwBox1.NewPict()
+    End Sub
+
     Public Property Kanji As String
         Get
             Return lbKanji.Text

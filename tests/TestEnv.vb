@@ -25,6 +25,9 @@ Public Module TestEnv
     ''' </summary>
     Public Function NewMain(ByVal dict As String) As main
         FixBaseDirectory()
+        ' Each test starts as a first start does, without reopening an earlier test's dictionary.
+        Dim ini As New IniFile(AppDomain.CurrentDomain.BaseDirectory & "app.ini")
+        ini.WriteString("Common", "lastdict", "")
         Dim f As New main
         f.Show()
         If dict <> "" Then f.InitTrain(dict)
