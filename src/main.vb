@@ -819,27 +819,17 @@ Partial Public Class main
         ToolStripLabel2.Text = IO.Path.GetFileNameWithoutExtension(file)
 
         trn = New trn_kanji
-        trn.oDict = oDict
-        trn.ml = ml
-        trn.FileName = file
-        trn.cnt_init = ini.GetString("TestKanji", "kanji_count", "10")
+        SetTrainer(trn, "TestKanji", file)
         trn.err_thr = ini.GetString("TestKanji", "error_thr", "25")
         trn.e_plus = ini.GetString("TestKanji", "est_right", "5")
         trn.e_minus = ini.GetString("TestKanji", "est_wrong", "6")
-        trn.thr_est = ini.GetString("TestKanji", "study_thr", "20")
         TrMode(0)
         trn.Init()
         NextClick1()
         hint1.Visible = False
 
         trn_paint = New trn_kanji_paint
-        trn_paint.oDict = oDict
-        trn_paint.ml = ml
-        trn_paint.FileName = file
-        trn_paint.cnt_init = ini.GetString("TestPaint", "kanji_count", "10")
-        trn_paint.right_answ = ini.GetString("TestPaint", "est_right", "5")
-        trn_paint.wrong_answ = ini.GetString("TestPaint", "est_wrong", "6")
-        trn_paint.thr_est = ini.GetString("TestPaint", "study_thr", "20")
+        SetTrainer(trn_paint, "TestPaint", file)
         trn_paint.Init()
         PntMode(0)
         TextBox1.Text = trn_paint.getWord()
@@ -848,13 +838,7 @@ Partial Public Class main
         hint2.Visible = False
 
         trn_chs = New train_choose
-        trn_chs.oDict = oDict
-        trn_chs.ml = ml
-        trn_chs.FileName = file
-        trn_chs.cnt_init = ini.GetString("Choice", "kanji_count", "20")
-        trn_chs.right_answ = ini.GetString("Choice", "est_right", "5")
-        trn_chs.wrong_answ = ini.GetString("Choice", "est_wrong", "6")
-        trn_chs.thr_est = ini.GetString("Choice", "study_thr", "10")
+        SetTrainer(trn_chs, "Choice", file)
         trn_chs.Init()
         NextChoose()
 
@@ -864,13 +848,7 @@ Partial Public Class main
         Uc_pzl_cont1.InitTrain()
 
         trn_word = New trn_kanji_word
-        trn_word.oDict = oDict
-        trn_word.ml = ml
-        trn_word.FileName = file
-        trn_word.cnt_init = ini.GetString("TestWord", "kanji_count", "20")
-        trn_word.right_answ = ini.GetString("TestWord", "est_right", "5")
-        trn_word.wrong_answ = ini.GetString("TestWord", "est_wrong", "6")
-        trn_word.thr_est = ini.GetString("TestWord", "study_thr", "20")
+        SetTrainer(trn_word, "TestWord", file)
         WrdMode(0)
         trn_word.Init()
         NextWord()
@@ -880,6 +858,22 @@ Partial Public Class main
         FilterSect()
         dgListKanji.DataSource = oDict.filtDt
         dgListWord.DataSource = oDict.filtDt_wrd
+    End Sub
+
+    ''' <summary>
+    ''' Hands a trainer the dictionary and the settings of its exercise's app.ini section.
+    ''' </summary>
+    Private Sub SetTrainer(ByVal t As Object, ByVal sect As String, ByVal file As String)
+        Dim ini As New IniFile(AppDomain.CurrentDomain.BaseDirectory + "app.ini")
+        t.oDict = oDict
+        t.ml = ml
+        t.FileName = file
+        t.cnt_init = ini.GetString(sect, "kanji_count", "10")
+        t.thr_est = ini.GetString(sect, "study_thr", "20")
+        If Not TypeOf t Is trn_kanji Then
+            t.right_answ = ini.GetString(sect, "est_right", "5")
+            t.wrong_answ = ini.GetString(sect, "est_wrong", "6")
+        End If
     End Sub
 
     Private Sub mnuOpenDict_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

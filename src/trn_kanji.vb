@@ -82,7 +82,7 @@ Public Class trn_kanji
         Return Page(ml, cur_kanji.a, sb)
     End Function
 
-    ' Shared with trn_kanji_word.
+    ' Shared with the other trainers.
 
     ''' <summary>
     ''' Copies up to cnt rows of src that match filter into a new table that dw shows shuffled, and

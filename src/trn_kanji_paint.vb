@@ -28,40 +28,19 @@ Public Class trn_kanji_paint
     Public dw As New DataView
     Public flagSave As Boolean = False
 
-    Private ds As DataSet
     Private cnt As Integer
     Private cur_word As Integer = 0
     Private thr_alarm As Boolean
-    Private rnd As New Random
 
     ''' <summary>
     ''' Returns False and sets cnt to 0 when no kanji has a null est4 or one of at most thr_est.
     ''' </summary>
     Public Function Init() As Boolean
-        Dim pk(0) As DataColumn
-
         oDict.SetFilter()
-        ds = New DataSet
-        ds.Tables.Add(oDict.ds.Tables(0).Clone)
-        ds.Tables(0).Columns.Add("rnd", Type.[GetType]("System.Decimal"))
-        pk(0) = ds.Tables(0).Columns.Item("code")
-        ds.Tables(0).PrimaryKey = pk
-
-        Dim dr() As DataRow = oDict.filtDt.Select("est4 is null or est4<=" + thr_est.ToString)
-        cnt = Math.Min(cnt_init, dr.Length)
-        If cnt <= 0 Then
-            cnt = 0
-            Return False
-        End If
-        For i As Integer = 0 To cnt - 1
-            ds.Tables(0).ImportRow(dr(i))
-            ds.Tables(0).Rows(i).Item("rnd") = rnd.Next()
-        Next
-        dw.Table = ds.Tables(0)
-        dw.Sort = "rnd"
+        cnt = trn_kanji.NewRound(oDict.filtDt, "est4 is null or est4<=" & thr_est, cnt_init, dw)
         cur_word = 0
         thr_alarm = False
-        Return True
+        Return cnt > 0
     End Function
 
     ''' <summary>
@@ -73,13 +52,12 @@ Public Class trn_kanji_paint
         If cnt <= 0 Then Return "-"
 
         If cur_word > cnt - 1 Then
-            Call SaveDictEst()
+            trn_kanji.SaveEst(dw.Table, oDict.ds.Tables(0), oDict.filtDt, oDict, FileName, "est4")
+            flagSave = True
             If thr_alarm Then
                 If Init() = False Then Return "-"
             Else
-                For i As Integer = 0 To cnt - 1
-                    ds.Tables(0).Rows(i).Item("rnd") = rnd.Next()
-                Next
+                trn_kanji.Shuffle(dw)
                 cur_word = 0
             End If
         End If
@@ -106,20 +84,5 @@ Public Class trn_kanji_paint
         If ok Then est = est + right_answ Else est = est - wrong_answ
         r.Item("est4") = est
         If est > thr_est Then thr_alarm = True
-    End Sub
-
-    ''' <summary>
-    ''' Writes the round's est4 into the dictionary and filtDt and saves FileName.
-    ''' </summary>
-    Private Sub SaveDictEst()
-        Dim code As Integer
-
-        For Each r As DataRow In ds.Tables(0).Rows
-            code = r.Item("code")
-            oDict.ds.Tables(0).Rows.Find(code).Item("est4") = r.Item("est4")
-            oDict.filtDt.Rows.Find(code).Item("est4") = r.Item("est4")
-        Next
-        oDict.TableToXml(FileName)
-        flagSave = True
     End Sub
 End Class

@@ -25,16 +25,8 @@ Public Class trn_puzzle
     ''' thr_est.
     ''' </summary>
     Public Function Init() As Boolean
-        Dim i As Integer
-        Dim dr() As DataRow = oDict.filtDt.Select("est6 is null or est6<=" + thr_est.ToString)
-        If dr.Length = 0 Then Return False
-
-        ' Clone keeps the primary key, so setEstim finds rows by code.
-        dt = oDict.ds.Tables(0).Clone
-        For i = 0 To Math.Min(cnt_init, dr.Length) - 1
-            dt.ImportRow(dr(i))
-        Next
-        dw1.Table = dt
+        If trn_kanji.NewRound(oDict.filtDt, "est6 is null or est6<=" & thr_est, cnt_init, dw1) = 0 Then Return False
+        dt = dw1.Table
         thr_alarm = False
         Return True
     End Function
@@ -87,14 +79,6 @@ Public Class trn_puzzle
     ''' Writes the round's est6 to the dictionary, its filtered table and its file.
     ''' </summary>
     Public Sub SaveDictEst()
-        Dim i As Integer
-        Dim code As Integer
-
-        For i = 0 To dt.Rows.Count - 1
-            code = dt.Rows(i).Item("code")
-            oDict.ds.Tables(0).Rows.Find(code).Item("est6") = dt.Rows(i).Item("est6")
-            oDict.filtDt.Rows.Find(code).Item("est6") = dt.Rows(i).Item("est6")
-        Next
-        oDict.TableToXml(oDict.filename)
+        trn_kanji.SaveEst(dt, oDict.ds.Tables(0), oDict.filtDt, oDict, oDict.filename, "est6")
     End Sub
 End Class
