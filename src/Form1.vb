@@ -521,8 +521,8 @@ Public Class Form1
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
 
-        ' CurrentRow is read below, so an empty grid is skipped.
-        If dg.RowCount > 0 Then
+        ' CurrentRow is read below, so a grid without a current row is skipped.
+        If Not dg.CurrentRow Is Nothing Then
             knjword = New kanji_word()
             knjword.oDict = Me.oDict
             knjword.ml = Me.ml

@@ -729,7 +729,7 @@ Partial Class main
         '
         'main
         '
-        Me.ClientSize = New System.Drawing.Size(900, 640)
+        Me.ClientSize = New System.Drawing.Size(1000, 660)
         Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.ts)
         Me.Controls.Add(Me.MenuStrip1)

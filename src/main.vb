@@ -941,9 +941,11 @@ Partial Public Class main
     End Sub
 
     Private Sub main_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If WindowState <> FormWindowState.Minimized Then Exit Sub
+        ' Minimising and hiding raise Resize more than once; only the first goes to the tray. The
+        ' window hides after the minimising has ended.
+        If WindowState <> FormWindowState.Minimized OrElse NotifyIcon1.Visible Then Exit Sub
         Dim ini As New IniFile(AppDomain.CurrentDomain.BaseDirectory + "app.ini")
-        Hide()
+        BeginInvoke(New MethodInvoker(AddressOf Hide))
         NotifyIcon1.Visible = True
         If ini.GetString("FlashCard", "show", "true").ToLower = "true" AndAlso Not oDict Is Nothing Then
             fMem = New frmMem

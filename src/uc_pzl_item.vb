@@ -45,6 +45,15 @@ Public Class uc_pzl_item
         Me.BackColor = Color.Silver
     End Sub
     ''' <summary>
+    ''' Paints the new colour at once: uc_pzl_cont shows it while the UI thread sleeps, and Mono's
+    ''' Refresh of the container does not repaint its items.
+    ''' </summary>
+    Protected Overrides Sub OnBackColorChanged(ByVal e As System.EventArgs)
+        MyBase.OnBackColorChanged(e)
+        Update()
+        Label1.Update()
+    End Sub
+    ''' <summary>
     ''' The item sits in the column's FlowLayoutPanel, so Parent.Parent is the uc_pzl_list. The
     ''' button click is not handled here, so opening the full text does not select the item.
     ''' </summary>

@@ -72,4 +72,21 @@ Public Class MainTests
         Assert.Equal(21, r("est1"))
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub FlashCardsShowTheDictionaryAndTheTrayBringsTheWindowBack()
+        Dim f As main = TestEnv.NewMain(TestEnv.TempCopy("sample.mkt"))
+        Dim mem As New frmMem
+        mem.ml = f.ml
+        mem.oDict = f.oDict
+        mem.Show()
+        Assert.Equal(1, f.oDict.ds.Tables(0).Select("kanji='" & mem.Label1.Text & "'").Length)
+        TestEnv.Click(mem.PictureBox6)
+        Assert.StartsWith("6", mem.Label2.Text)
+        TestEnv.Click(mem.PictureBox1)
+        f.Hide()
+        f.ОткрытьToolStripMenuItem.PerformClick()
+        Assert.True(f.Visible)
+        f.Close()
+    End Sub
 End Class

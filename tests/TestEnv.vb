@@ -51,4 +51,11 @@ Public Module TestEnv
                             End Sub
         tm.Start()
     End Sub
+
+    ''' <summary>
+    ''' A click on a control that has no PerformClick, such as a PictureBox.
+    ''' </summary>
+    Public Sub Click(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
+    End Sub
 End Module
