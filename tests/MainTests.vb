@@ -9,7 +9,12 @@ Public Class MainTests
         Assert.Equal("6", f.ToolStripStatusLabel6.Text)
         Assert.Equal(8, f.dg.Rows.Count)
         Assert.Equal(6, f.dg2.Rows.Count)
-        Assert.Null(f.tpExChoice.Controls("WordNothingChoice"))
+        ' Every exercise asks its first item.
+        Assert.Equal(1, f.oDict.ds.Tables(0).Select("kanji='" & f.Label2.Text & "'").Length)
+        Assert.NotEqual("-", f.TextBox1.Text)
+        Assert.NotEqual("", f.Uc_kanji_choice1.Kanji)
+        Assert.Equal(8, f.Uc_pzl_cont1.pzlKanji.FlowLayoutPanel1.Controls.Count)
+        Assert.Equal(1, f.oDict.ds.Tables(1).Select("kanji='" & f.lbExWordKanji.Text & "'").Length)
         f.Close()
     End Sub
 
