@@ -58,6 +58,20 @@ Public Class DictKanjiTests
     End Sub
 
     <Fact>
+    Public Sub ImportTable_AddsKanjiLinesWithOptionalDescription()
+        Dim d As MLKanjiTrainer.DictKanji = NewDict()
+        Dim f As String = TempFile(".txt")
+        File.WriteAllText(f, "火" & vbTab & "カ" & vbTab & "ひ" & vbTab & "fire" & vbLf & vbLf &
+                          "水" & vbTab & "スイ" & vbTab & "みず" & vbTab & "water" & vbTab & "element" & vbLf, Encoding.UTF8)
+        d.ImportTable(f)
+        File.Delete(f)
+        Assert.Equal(4, d.ds.Tables(0).Rows.Count)
+        Assert.Equal("fire", CStr(d.ds.Tables(0).Rows(2)("translation")))
+        Assert.Equal("", CStr(d.ds.Tables(0).Rows(2)("description")))
+        Assert.Equal("element", CStr(d.ds.Tables(0).Rows(3)("description")))
+    End Sub
+
+    <Fact>
     Public Sub ImportTable2_LinksEachWordToTheFirstKanjiItContains()
         Dim d As MLKanjiTrainer.DictKanji = NewDict()
         Dim f As String = TempFile(".txt")
