@@ -464,12 +464,7 @@ Partial Public Class main
     End Sub
 
     Private Sub Button12_Click(sender As System.Object, e As System.EventArgs)
-        hint2.Kanji = trn_paint.cur_kanji.c
-        hint2.onread = trn_paint.cur_kanji.onread
-        hint2.kunread = trn_paint.cur_kanji.kunread
-        hint2.Translation = trn_paint.cur_kanji.translation
-        hint2.Stroke = trn_paint.cur_kanji.stroke
-        hint2.Visible = True
+        ShowPaintHint()
 
         btnExPaintRight.Visible = False
         btnExPaintWrong.Visible = False
@@ -910,16 +905,23 @@ Partial Public Class main
     End Sub
 
     Private Sub btnExPaintCheck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ShowPaintHint()
+        btnExPaintCheck.Visible = False
+        btnExPaintNext.Visible = False
+        btnExPaintRight.Visible = True
+        btnExPaintWrong.Visible = True
+    End Sub
+
+    ''' <summary>
+    ''' Shows the paint test's current kanji with its strokes in hint2.
+    ''' </summary>
+    Sub ShowPaintHint()
         hint2.Kanji = trn_paint.cur_kanji.c
         hint2.onread = trn_paint.cur_kanji.onread
         hint2.kunread = trn_paint.cur_kanji.kunread
         hint2.Translation = trn_paint.cur_kanji.translation
         hint2.Stroke = trn_paint.cur_kanji.stroke
         hint2.Visible = True
-        btnExPaintCheck.Visible = False
-        btnExPaintNext.Visible = False
-        btnExPaintRight.Visible = True
-        btnExPaintWrong.Visible = True
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
