@@ -199,7 +199,8 @@ Public Class Form1
         Dim dg1 As DataGridView = CType(sender, DataGridView)
         Dim row1 As DataGridViewRow
 
-        If Not dg1.CurrentRow Is Nothing Then
+        ' While a row is being removed, the grid can make a row without values current for a moment.
+        If Not dg1.CurrentRow Is Nothing AndAlso Not dg1.CurrentRow.Cells("code").Value Is Nothing Then
             row1 = dg1.CurrentRow
             ' cur_cod is the key that SaveRow, delete and the word dialog all work on, so it must
             ' follow the current row.
@@ -365,7 +366,7 @@ Public Class Form1
         If odlg.ShowDialog() = DialogResult.OK Then
             ' tsbImp is enabled only after New or Open, so oDict exists here.
             oDict.ImportTable(odlg.FileName)
-            Me.dg.DataSource = oDict.ds.Tables(0)
+            Me.dg.DataSource = New BindingSource(oDict.ds, oDict.ds.Tables(0).TableName)
             ' SetFont runs after binding so the grid cells also pick up the configured font.
             SetFont()
             dg.Visible = True
@@ -447,7 +448,7 @@ Public Class Form1
         'Создание таблицы
         oDict = New DictKanji()
         oDict.CreateTable()
-        dg.DataSource = oDict.ds.Tables(0)
+        dg.DataSource = New BindingSource(oDict.ds, oDict.ds.Tables(0).TableName)
         dg.Visible = True
         TextKana1.Text = ""
         TextKana2.Text = ""
@@ -494,6 +495,8 @@ Public Class Form1
 
             'удаление выделенного кандзи
             row.Delete()
+            ' The fields and cur_cod follow the row that is current once the kanji is gone.
+            dg_CurrentCellChanged(dg, EventArgs.Empty)
 
         Catch ex As Exception
 

@@ -1,0 +1,51 @@
+Imports System.Reflection
+
+''' <summary>
+''' The dictionary editor (Form1): kanji rows, the words window of the current kanji, delete and save.
+''' </summary>
+Public Class EditorTests
+    Private Shared Sub AddKanji(ByVal f As Form1, ByVal k As String)
+        f.tsbAdd.PerformClick()
+        f.KanjiText = k
+        f.TranslationText = k
+        f.Button5.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub DeletedKanjiLeavesTheSavedFileAndTheWordsWindowFollowsTheCurrentKanji()
+        Dim f As New Form1
+        f.ml = LookupTests.NewMl()
+        f.Show()
+        f.tsbNew.PerformClick()
+        For Each k As String In New String() {"日", "月", "火"}
+            AddKanji(f, k)
+        Next
+        f.dg.CurrentCell = f.dg.Rows(2).Cells("kanji")
+        Dim shown As Integer = -1
+        TestEnv.OnDialog(Of kanji_word)(Sub(w)
+                                            w.tsbAdd.PerformClick()
+                                            w.KanjiText = "花火"
+                                            w.Button1.PerformClick()
+                                            shown = w.dg.RowCount
+                                            w.Close()
+                                        End Sub)
+        f.Button6.PerformClick()
+        Assert.Equal(1, shown)
+
+        f.dg.CurrentCell = f.dg.Rows(1).Cells("kanji")
+        f.tsbDel.PerformClick()
+        Assert.Equal(2, f.dg.RowCount)
+        Assert.Equal(CStr(f.dg.CurrentRow.Cells("kanji").Value), f.KanjiText)
+
+        Dim saved As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".mkt")
+        Dim o As DictKanji = GetType(Form1).GetField("oDict", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+        o.filename = saved
+        f.tsbSave.PerformClick()
+        f.Close()
+        Dim d As New DictKanji
+        d.XmlToTable(saved)
+        File.Delete(saved)
+        Assert.Equal("日|火", String.Join("|", d.ds.Tables(0).Select().Select(Function(r) CStr(r("kanji")))))
+        Assert.Equal(d.ds.Tables(0).Select("kanji='火'")(0)("code"), d.ds.Tables(1).Select("kanji='花火'")(0)("parcode"))
+    End Sub
+End Class
