@@ -64,7 +64,7 @@ Public Class frmMem
             If System.IO.File.Exists(bgImage) Then
                 Me.BackgroundImage = Drawing.Image.FromFile(bgImage)
             Else
-                Me.BackgroundImage = Drawing.Image.FromFile(System.AppDomain.CurrentDomain.BaseDirectory & "default\back_02.png")
+                Me.BackgroundImage = Drawing.Image.FromFile(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "default", "back_02.png"))
             End If
         End If
 

@@ -806,9 +806,12 @@ Partial Public Class main
     ''' </summary>
     Public Sub InitTrain(ByVal file As String)
         Dim ini As New IniFile(AppDomain.CurrentDomain.BaseDirectory + "app.ini")
-        oDict = New DictKanji
-        oDict.CreateTable()
-        oDict.XmlToTable(file)
+        Dim d As New DictKanji
+        d.XmlToTable(file)
+        ' As in the editor's Open: a file without this program's codedb is refused, and the
+        ' dictionary that is open and lastdict stay.
+        If d.ds.ExtendedProperties("codedb") <> d.codedb Then MsgBox(ml.NotRightDict) : Exit Sub
+        oDict = d
         oDict.fontname = ini.GetString("Font", "fontname", "MS Mincho")
         ini.WriteString("Common", "lastdict", file)
         ToolStripLabel2.Text = IO.Path.GetFileNameWithoutExtension(file)
@@ -829,6 +832,12 @@ Partial Public Class main
         PntMode(0)
         TextBox1.Text = trn_paint.getWord()
         If TextBox1.Text = "-" Then PntMode(1)
+        ' The Drawing settings, as the editor's pad takes them.
+        DrwBox1.BackImage = ini.GetString("Common", "backimage", "")
+        DrwBox1.dotPause = ini.GetString("Common", "dot_pause", "30")
+        DrwBox1.strokePause = ini.GetString("Common", "stroke_pause", "300")
+        DrwBox1.ColorBrush = Color.FromArgb(ini.GetString("Common", "color", "-65536"))
+        DrwBox1.Gradient = ini.GetString("Common", "gradient", "true")
         DrwBox1.NewPict()
         hint2.Visible = False
 
@@ -949,7 +958,8 @@ Partial Public Class main
         Dim ini As New IniFile(AppDomain.CurrentDomain.BaseDirectory + "app.ini")
         BeginInvoke(New MethodInvoker(AddressOf Hide))
         NotifyIcon1.Visible = True
-        If ini.GetString("FlashCard", "show", "true").ToLower = "true" AndAlso Not oDict Is Nothing Then
+        ' The flash cards need the activation of the General page too, as the settings say.
+        If ini.GetString("FlashCard", "show", "true").ToLower = "true" AndAlso ini.GetString("Common", "activation", "false").ToLower = "true" AndAlso Not oDict Is Nothing Then
             fMem = New frmMem
             fMem.ml = ml
             fMem.oDict = oDict
@@ -966,6 +976,7 @@ Partial Public Class main
     ''' </summary>
     Public Sub Open()
         Timer1.Stop()
+        If Not fMem Is Nothing Then fMem.Close()
         NotifyIcon1.Visible = False
         Show()
         WindowState = FormWindowState.Normal

@@ -79,19 +79,50 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub FlashCardsShowTheDictionaryAndTheTrayBringsTheWindowBack()
+    Public Sub FlashCardsShowTheDictionaryAndCloseWhenTheWindowComesBack()
         Dim f As main = TestEnv.NewMain(TestEnv.TempCopy("sample.mkt"))
+        Dim ini As New IniFile(AppDomain.CurrentDomain.BaseDirectory & "app.ini")
+        ' A back image that is gone gives the bundled one.
+        ini.WriteString("FlashCard", "backimage", "missing.png")
         Dim mem As New frmMem
         mem.ml = f.ml
         mem.oDict = f.oDict
-        mem.Show()
+        ' As main_Resize opens them on minimising, which needs a window manager that is not here.
+        GetType(main).GetField("fMem", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, mem)
+        Try
+            mem.Show()
+        Finally
+            ini.WriteString("FlashCard", "backimage", "")
+        End Try
+        Assert.NotNull(mem.BackgroundImage)
         Assert.Equal(1, f.oDict.ds.Tables(0).Select("kanji='" & mem.Label1.Text & "'").Length)
         TestEnv.Click(mem.PictureBox6)
         Assert.StartsWith("6", mem.Label2.Text)
-        TestEnv.Click(mem.PictureBox1)
         f.Hide()
         f.ОткрытьToolStripMenuItem.PerformClick()
         Assert.True(f.Visible)
+        Assert.False(mem.Visible)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AFileThatIsNotADictionaryIsRefusedAndTheOpenOneStays()
+        Dim file As String = TestEnv.TempCopy("sample.mkt")
+        Dim f As main = TestEnv.NewMain(file)
+        Dim other As String = TestEnv.TempCopy("sample.mkt")
+        IO.File.WriteAllText(other, IO.File.ReadAllText(other).Replace("MLKanjiTrainer.dict", "other"))
+        Dim shown As Boolean = False
+        Dim tm As New Timer With {.Interval = 50}
+        AddHandler tm.Tick, Sub()
+                                For Each o As Form In Application.OpenForms
+                                    If o.GetType().Name = "MessageBoxForm" Then tm.Stop() : shown = True : o.Close() : Exit For
+                                Next
+                            End Sub
+        tm.Start()
+        f.InitTrain(other)
+        Assert.True(shown)
+        Assert.Equal(file, f.oDict.filename)
+        Assert.Equal(file, New IniFile(AppDomain.CurrentDomain.BaseDirectory & "app.ini").GetString("Common", "lastdict", ""))
         f.Close()
     End Sub
 End Class

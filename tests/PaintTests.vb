@@ -41,6 +41,23 @@ Public Class PaintTests
     End Sub
 
     <Fact>
+    Public Sub PaintTestPadTakesTheDrawingSettings()
+        FixBaseDirectory()
+        Dim ini As New IniFile(AppDomain.CurrentDomain.BaseDirectory & "app.ini")
+        ini.WriteString("Common", "color", Color.Blue.ToArgb().ToString())
+        ini.WriteString("Common", "gradient", "false")
+        Try
+            Dim f As main = NewMain(TempCopy("sample.mkt"))
+            Assert.Equal(Color.Blue.ToArgb(), f.DrwBox1.ColorBrush.ToArgb())
+            Assert.False(f.DrwBox1.Gradient)
+            f.Close()
+        Finally
+            ini.WriteString("Common", "color", "-65536")
+            ini.WriteString("Common", "gradient", "true")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DecodeKanji_EncodeKanji_RoundTripInSaveLayout()
         ' Two strokes: 2 points (10,20)-(30,40) and 3 points (5,5)-(6,6)-(7,7).
         Dim b() As Byte = {2, 1, 10, 20, 30, 40, 2, 5, 5, 6, 6, 7, 7}
