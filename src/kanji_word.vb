@@ -232,7 +232,8 @@ Public Class kanji_word
     ''' </summary>
     Private Sub dg_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dg.CurrentCellChanged
         Dim dg_a As DataGridView = CType(sender, DataGridView)
-        If dg_a.CurrentRow IsNot Nothing Then
+        ' While a row is being removed, the grid can make a row without values current for a moment.
+        If dg_a.CurrentRow IsNot Nothing AndAlso dg_a.CurrentRow.Cells("code").Value IsNot Nothing Then
             With dg_a.CurrentRow
                 cur_cod = CInt(.Cells("code").Value)
                 Me.TextKana2.Text = .Cells("kanji").Value.ToString
@@ -275,6 +276,8 @@ Public Class kanji_word
             Me.mode(3)
             Dim dr As DataRow = Me.oDict.ds.Tables(1).Rows.Find(cur_cod)
             dr.Delete()
+            ' The fields and cur_cod follow the row that is current once the word is gone.
+            dg_CurrentCellChanged(dg, EventArgs.Empty)
         Else
             MsgBox(ml.text08, MsgBoxStyle.OkOnly, "Сообщение")
         End If

@@ -12,7 +12,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub DeletedKanjiLeavesTheSavedFileAndTheWordsWindowFollowsTheCurrentKanji()
+    Public Sub DeletedKanjiAndWordLeaveTheSavedFileAndTheWordsWindowFollowsTheCurrentKanji()
         Dim f As New Form1
         f.ml = LookupTests.NewMl()
         f.Show()
@@ -23,14 +23,18 @@ Public Class EditorTests
         f.dg.CurrentCell = f.dg.Rows(2).Cells("kanji")
         Dim shown As Integer = -1
         TestEnv.OnDialog(Of kanji_word)(Sub(w)
-                                            w.tsbAdd.PerformClick()
-                                            w.KanjiText = "花火"
-                                            w.Button1.PerformClick()
+                                            For Each k As String In New String() {"火山", "花火", "火事"}
+                                                w.tsbAdd.PerformClick()
+                                                w.KanjiText = k
+                                                w.Button1.PerformClick()
+                                            Next
+                                            w.dg.CurrentCell = w.dg.Rows(1).Cells("kanji")
+                                            w.tsbDel.PerformClick()
                                             shown = w.dg.RowCount
                                             w.Close()
                                         End Sub)
         f.Button6.PerformClick()
-        Assert.Equal(1, shown)
+        Assert.Equal(2, shown)
 
         f.dg.CurrentCell = f.dg.Rows(1).Cells("kanji")
         f.tsbDel.PerformClick()
@@ -46,6 +50,7 @@ Public Class EditorTests
         d.XmlToTable(saved)
         File.Delete(saved)
         Assert.Equal("日|火", String.Join("|", d.ds.Tables(0).Select().Select(Function(r) CStr(r("kanji")))))
-        Assert.Equal(d.ds.Tables(0).Select("kanji='火'")(0)("code"), d.ds.Tables(1).Select("kanji='花火'")(0)("parcode"))
+        Assert.Equal(2, d.ds.Tables(1).Rows.Count)
+        Assert.Equal("火山|火事", String.Join("|", d.ds.Tables(1).Select("parcode=" & CStr(d.ds.Tables(0).Select("kanji='火'")(0)("code"))).Select(Function(r) CStr(r("kanji")))))
     End Sub
 End Class
