@@ -249,6 +249,7 @@ Partial Class Form1
         Me.dg.Location = New System.Drawing.Point(0, 313)
         Me.dg.Name = "dg"
         Me.dg.RowHeadersWidth = 25
+        Me.dg.RowTemplate.Height = 28
         Me.dg.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dg.Size = New System.Drawing.Size(806, 201)
         Me.dg.TabIndex = 15

@@ -57,6 +57,7 @@ Partial Class KanjiList
         Me.dg.Location = New System.Drawing.Point(8, 36)
         Me.dg.Name = "dg"
         Me.dg.RowHeadersWidth = 25
+        Me.dg.RowTemplate.Height = 28
         Me.dg.Size = New System.Drawing.Size(768, 380)
         Me.dg.TabIndex = 2
         '

@@ -44,6 +44,7 @@ Partial Class ListKanji
         Me.dg.Name = "dg"
         Me.dg.ReadOnly = True
         Me.dg.RowHeadersWidth = 21
+        Me.dg.RowTemplate.Height = 28
         Me.dg.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.kanji.DataPropertyName = "kanji"
         Me.kanji.Name = "kanji"

@@ -68,6 +68,7 @@ Partial Class kanji_word
         Me.dg.Location = New System.Drawing.Point(0, 141)
         Me.dg.Name = "dg"
         Me.dg.RowHeadersWidth = 25
+        Me.dg.RowTemplate.Height = 28
         Me.dg.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dg.Size = New System.Drawing.Size(669, 239)
         Me.dg.TabIndex = 0

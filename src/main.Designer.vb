@@ -473,7 +473,7 @@ Partial Class main
         Me.tpKanjiPzl.Text = "Kanji puzzle"
         Me.Uc_pzl_cont1.Location = New System.Drawing.Point(5, 40)
         Me.Uc_pzl_cont1.Name = "Uc_pzl_cont1"
-        Me.Uc_pzl_cont1.Size = New System.Drawing.Size(865, 391)
+        Me.Uc_pzl_cont1.Size = New System.Drawing.Size(950, 391)
         Me.Button3.Location = New System.Drawing.Point(10, 8)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
