@@ -958,14 +958,15 @@ Partial Public Class main
         Dim ini As New IniFile(AppDomain.CurrentDomain.BaseDirectory + "app.ini")
         BeginInvoke(New MethodInvoker(AddressOf Hide))
         NotifyIcon1.Visible = True
+        Dim activation As Boolean = ini.GetString("Common", "activation", "false").ToLower = "true"
         ' The flash cards need the activation of the General page too, as the settings say.
-        If ini.GetString("FlashCard", "show", "true").ToLower = "true" AndAlso ini.GetString("Common", "activation", "false").ToLower = "true" AndAlso Not oDict Is Nothing Then
+        If ini.GetString("FlashCard", "show", "true").ToLower = "true" AndAlso activation AndAlso Not oDict Is Nothing Then
             fMem = New frmMem
             fMem.ml = ml
             fMem.oDict = oDict
             fMem.Show()
         End If
-        If ini.GetString("Common", "activation", "false").ToLower = "true" Then
+        If activation Then
             Timer1.Interval = ini.GetString("Common", "activation_min", "30") * 60000
             Timer1.Start()
         End If
