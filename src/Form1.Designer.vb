@@ -246,6 +246,7 @@ Partial Class Form1
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.dg.DefaultCellStyle = DataGridViewCellStyle2
         Me.dg.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.dg.ReadOnly = True
         Me.dg.Location = New System.Drawing.Point(0, 313)
         Me.dg.Name = "dg"
         Me.dg.RowHeadersWidth = 25

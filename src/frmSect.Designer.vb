@@ -50,6 +50,7 @@ Partial Class frmSect
         Me.dg.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dg.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.code, Me.name1, Me.default1})
         Me.dg.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.dg.ReadOnly = True
         Me.dg.Location = New System.Drawing.Point(0, 28)
         Me.dg.Name = "dg"
         Me.dg.RowHeadersWidth = 21

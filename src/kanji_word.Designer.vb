@@ -65,6 +65,7 @@ Partial Class kanji_word
         Me.dg.DefaultCellStyle = DataGridViewCellStyle2
         Me.dg.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.dg.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.dg.ReadOnly = True
         Me.dg.Location = New System.Drawing.Point(0, 141)
         Me.dg.Name = "dg"
         Me.dg.RowHeadersWidth = 25
