@@ -301,6 +301,20 @@ Public Class DrwBox
     Public Property strokePause As Integer = 300
 
     ''' <summary>
+    ''' Takes the Drawing settings of [Common] in app.ini, for the editor's pad and the paint test's.
+    ''' The ini strings are converted to numbers and booleans on assignment, so a non-numeric
+    ''' value fails here. The colour is stored as a signed ARGB integer: the default -65536 is
+    ''' FFFF0000 in hex, opaque red.
+    ''' </summary>
+    Public Sub LoadSettings(ByVal ini As IniFile)
+        BackImage = ini.GetString("Common", "backimage", "")
+        dotPause = ini.GetString("Common", "dot_pause", "30")
+        strokePause = ini.GetString("Common", "stroke_pause", "300")
+        ColorBrush = Color.FromArgb(ini.GetString("Common", "color", "-65536"))
+        Gradient = ini.GetString("Common", "gradient", "true")
+    End Sub
+
+    ''' <summary>
     ''' With Gradient the stroke fades from ColorBrush towards white, up to 60% at its last segment.
     ''' </summary>
     Private Function PenColor(ByVal j As Integer, ByVal n As Integer) As Color

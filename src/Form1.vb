@@ -103,23 +103,12 @@ Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim ini As IniFile = New IniFile(AppDomain.CurrentDomain.BaseDirectory() + "app.ini")
-        Dim strPath As String
         Dim lngel As LangElement
 
         'Загружаем языки
         SetLang()
         dg.AutoGenerateColumns = False
-        strPath = ini.GetString("Common", "backimage", "")
-        Me.drw1.BackImage = strPath
-
-        ' The ini strings are converted to numbers and booleans on assignment, so a non-numeric
-        ' value fails here while the form loads.
-        drw1.dotPause = ini.GetString("Common", "dot_pause", "30")
-        drw1.strokePause = ini.GetString("Common", "stroke_pause", "300")
-        ' The colour is stored as a signed ARGB integer. The default -65536 is &HFFFF0000, which
-        ' is alpha 255, red 255, green 0 and blue 0, so opaque red.
-        drw1.ColorBrush = Color.FromArgb(ini.GetString("Common", "color", "-65536"))
-        drw1.Gradient = ini.GetString("Common", "gradient", "true")
+        drw1.LoadSettings(ini)
 
         Me.drw1.NewPict()
         Label1.Text = ""

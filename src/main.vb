@@ -832,12 +832,7 @@ Partial Public Class main
         PntMode(0)
         TextBox1.Text = trn_paint.getWord()
         If TextBox1.Text = "-" Then PntMode(1)
-        ' The Drawing settings, as the editor's pad takes them.
-        DrwBox1.BackImage = ini.GetString("Common", "backimage", "")
-        DrwBox1.dotPause = ini.GetString("Common", "dot_pause", "30")
-        DrwBox1.strokePause = ini.GetString("Common", "stroke_pause", "300")
-        DrwBox1.ColorBrush = Color.FromArgb(ini.GetString("Common", "color", "-65536"))
-        DrwBox1.Gradient = ini.GetString("Common", "gradient", "true")
+        DrwBox1.LoadSettings(ini)
         DrwBox1.NewPict()
         hint2.Visible = False
 
