@@ -22,7 +22,7 @@ Public Class DrwBox
 
     Public Sub New()
         InitializeComponent()
-        ' Blank placeholders at the indexes read below: Imgs 0 and 1, Imgs2 0 and 2.
+        ' Blank placeholders at the indexes read below: Imgs 0 and 1, Imgs2 0.
         For i As Integer = 0 To 2
             Imgs.Images.Add(Blank(128, 128))
             Imgs2.Images.Add(Blank(256, 128))
@@ -39,6 +39,7 @@ Public Class DrwBox
         img = New Bitmap(Imgs.Images.Item(1))
 
         e.Graphics.DrawImage(img, Me.ClientRectangle, New Rectangle(0, 0, img.Width, img.Height), GraphicsUnit.Pixel)
+        img.Dispose()
 
     End Sub
 
@@ -73,6 +74,7 @@ Public Class DrwBox
     ''' </summary>
     Public Sub NewPict()
         Dim kof As Integer = 2
+        Dim oldImg As Bitmap = img
 
         If bigPage = 0 Then
             img = New Bitmap(Imgs.Images.Item(0))
@@ -83,11 +85,14 @@ Public Class DrwBox
             Me.Width = 136 * kof
             Pict.Width = 128 * kof
         End If
+        Me.Height = 72 * kof
         Pict.Height = 64 * kof
 
+        If grph IsNot Nothing Then grph.Dispose()
         grph = Graphics.FromImage(img)
         If imgBack IsNot Nothing Then grph.DrawImage(imgBack, 0, 0, img.Width, img.Height)
         Pict.Image = img
+        If oldImg IsNot Nothing Then oldImg.Dispose()
 
 
         cntStroke = 0
@@ -96,7 +101,8 @@ Public Class DrwBox
     ''' <summary>
     ''' File format, all single bytes: the stroke count, then for each stroke its last point index
     ''' followed by X,Y pairs. A ten-point stroke is written as 9 and then twenty bytes. A count,
-    ''' index or coordinate outside 0..255 makes the Byte conversion throw.
+    ''' index or coordinate outside 0..255 makes the Byte conversion throw; the file is closed
+    ''' either way.
     ''' </summary>
     Public Sub Save(ByVal sfile As String)
         If sfile = "" Then
@@ -112,21 +118,24 @@ Public Class DrwBox
 
 
         oFile = New System.IO.BinaryWriter(System.IO.File.Open(sfile, IO.FileMode.Create))
-        mb = cntStroke
-        oFile.Write(mb)
-        For i = 1 To cntStroke
-            arrP = arrStroke(i)
-            mb = UBound(arrP)
+        Try
+            mb = cntStroke
             oFile.Write(mb)
-            For j = 0 To UBound(arrP)
-                mb = arrP(j).X
+            For i = 1 To cntStroke
+                arrP = arrStroke(i)
+                mb = UBound(arrP)
                 oFile.Write(mb)
-                mb = arrP(j).Y
-                oFile.Write(mb)
+                For j = 0 To UBound(arrP)
+                    mb = arrP(j).X
+                    oFile.Write(mb)
+                    mb = arrP(j).Y
+                    oFile.Write(mb)
+                Next
             Next
-        Next
-        oFile.Flush()
-        oFile.Close()
+            oFile.Flush()
+        Finally
+            oFile.Close()
+        End Try
         oFile = Nothing
     End Sub
 
@@ -150,21 +159,24 @@ Public Class DrwBox
 
 
         oFile = New System.IO.BinaryReader(System.IO.File.Open(sfile, IO.FileMode.Open))
-        cntStroke = oFile.ReadByte
-        ReDim Preserve arrStroke(cntStroke)
-        For i = 1 To cntStroke
-            ic = oFile.ReadByte
-            ' ReDim Preserve allocates a new array, so each stroke stored below keeps its own
-            ' points.
-            ReDim Preserve arrP(ic)
+        Try
+            cntStroke = oFile.ReadByte
+            ReDim Preserve arrStroke(cntStroke)
+            For i = 1 To cntStroke
+                ic = oFile.ReadByte
+                ' ReDim Preserve allocates a new array, so each stroke stored below keeps its own
+                ' points.
+                ReDim Preserve arrP(ic)
 
-            For j = 0 To ic
-                arrP(j).X = oFile.ReadByte
-                arrP(j).Y = oFile.ReadByte
+                For j = 0 To ic
+                    arrP(j).X = oFile.ReadByte
+                    arrP(j).Y = oFile.ReadByte
+                Next
+                arrStroke(i) = arrP
             Next
-            arrStroke(i) = arrP
-        Next
-        oFile.Close()
+        Finally
+            oFile.Close()
+        End Try
         oFile = Nothing
 
     End Sub
@@ -201,21 +213,25 @@ Public Class DrwBox
         Dim arrP() As Point
 
         Dim kof As Integer = 2
+        Dim oldImg As Bitmap = img
 
         If bigPage = 0 Then
             img = New Bitmap(Imgs.Images.Item(0))
             Me.Width = 72 * kof
             Pict.Width = 64 * kof
         Else
-            img = New Bitmap(Imgs2.Images.Item(2))
+            img = New Bitmap(Imgs2.Images.Item(0))
             Me.Width = 136 * kof
             Pict.Width = 128 * kof
         End If
+        Me.Height = 72 * kof
         Pict.Height = 64 * kof
 
+        If grph IsNot Nothing Then grph.Dispose()
         grph = Graphics.FromImage(img)
         If imgBack IsNot Nothing Then grph.DrawImage(imgBack, 0, 0, img.Width, img.Height)
         Pict.Image = img
+        If oldImg IsNot Nothing Then oldImg.Dispose()
         If mode <> 0 Then Pict.Refresh()
 
         For i = 1 To cntStroke
@@ -378,10 +394,11 @@ Public Class DrwBox
 
     ''' <summary>
     ''' While the button is down in mode 1, adds the point (kept inside the pad, so it fits a byte)
-    ''' and draws the segment from the last one.
+    ''' and draws the segment from the last one. A stroke ends at point index 255, the largest
+    ''' that its byte holds.
     ''' </summary>
     Private Sub Pict_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If msUp Or modeDrw <> 1 Then Exit Sub
+        If msUp Or modeDrw <> 1 Or cntPnt = 255 Then Exit Sub
         Dim p As New Point(Math.Min(Math.Max(e.X, 0), Pict.Width - 1), Math.Min(Math.Max(e.Y, 0), Pict.Height - 1))
 
         cntPnt = cntPnt + 1

@@ -131,7 +131,7 @@ Public Class Form1
             TextKana2.kana = True
             TextKana2.autoswitch = True
             TextKana2.sw_hiragana = True
-            TextKana3.sw_double = True
+            TextKana2.sw_double = True
             TextKana2.Engl_key = LANG_EN_US
             TextKana2.Nat_key = LANG_NL
 
@@ -375,15 +375,14 @@ Public Class Form1
         odlg.RestoreDirectory = True
 
         If odlg.ShowDialog() = DialogResult.OK Then
-            oDict = New DictKanji()
-            oDict.CreateTable()
-            oDict.XmlToTable(odlg.FileName)
-            dg.Visible = False
+            Dim newDict As DictKanji = New DictKanji()
+            newDict.CreateTable()
+            newDict.XmlToTable(odlg.FileName)
 
-            ' A file without a codedb property, or with a different one, is rejected. The grid
-            ' stays hidden, and oDict already holds the rejected file.
-            If Not oDict.ds.ExtendedProperties.Item("codedb") Is Nothing Then
-                If oDict.ds.ExtendedProperties.Item("codedb") <> oDict.codedb Then
+            ' A file without a codedb property, or with a different one, is rejected, and the
+            ' dictionary that is open stays.
+            If Not newDict.ds.ExtendedProperties.Item("codedb") Is Nothing Then
+                If newDict.ds.ExtendedProperties.Item("codedb") <> newDict.codedb Then
                     MsgBox(ml.NotRightDict)
                     Return
                 End If
@@ -391,6 +390,8 @@ Public Class Form1
                 MsgBox(ml.NotRightDict)
                 Return
             End If
+            oDict = newDict
+            dg.Visible = False
             ' Binding by table name goes through a BindingSource on the whole DataSet.
             dg.DataSource = New BindingSource(oDict.ds, oDict.ds.Tables(0).TableName)
             dg.Visible = True
@@ -435,6 +436,8 @@ Public Class Form1
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbNew.Click
         'Создание таблицы
+        ' The new dictionary starts in view mode, so no edit of the old one is saved into it.
+        mode(3)
         oDict = New DictKanji()
         oDict.CreateTable()
         dg.DataSource = New BindingSource(oDict.ds, oDict.ds.Tables(0).TableName)
@@ -470,17 +473,16 @@ Public Class Form1
             ' cannot run against the row being deleted below.
             Call mode(3)
 
-
+            ' Rows.Find looks up cur_cod as the primary key of Tables(0), so that table must have
+            ' one. Without a kanji of that code nothing is deleted, its words included.
+            row = oDict.ds.Tables(0).Rows.Find(cur_cod)
+            If row Is Nothing Then Exit Sub
 
             'удаление строк ассоциированного словаря
             rowpar = oDict.ds.Tables(1).Select("parcode=" & cur_cod.ToString)
             For i = rowpar.Length - 1 To 0 Step -1
                 rowpar(i).Delete()
             Next
-
-            ' Rows.Find looks up cur_cod as the primary key of Tables(0), so that table must have
-            ' one.
-            row = oDict.ds.Tables(0).Rows.Find(cur_cod)
 
             'удаление выделенного кандзи
             row.Delete()

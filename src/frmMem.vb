@@ -166,7 +166,13 @@ Public Class frmMem
     End Sub
 
     Public Sub getNextCard()
-        ' Removes the previous card's labels before building new ones.
+        ' Removes the previous card's labels, disposing them and their fonts, before building new
+        ' ones.
+        For i As Integer = Panel1.Controls.Count - 1 To 0 Step -1
+            Dim oldFont As Drawing.Font = Panel1.Controls(i).Font
+            Panel1.Controls(i).Dispose()
+            oldFont.Dispose()
+        Next
         Panel1.Controls.Clear()
         Dim KunRead_L As Label
         Dim OnRead_L As Label
@@ -181,9 +187,11 @@ Public Class frmMem
         trn.getWord()
 
         Me.Label1.Text = trn.cur_kanji.a
+        Dim lastFont As Drawing.Font = Label1.Font
         Label1.Font = New Drawing.Font(oDict.fontname, 48.0!, _
                                        Drawing.FontStyle.Regular, Drawing.GraphicsUnit.Point, _
                                        CType(204, Byte))
+        lastFont.Dispose()
 
 
         On_L = New Label

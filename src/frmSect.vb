@@ -25,6 +25,7 @@ Public Class frmSect
         EditSect.ml = ml
         EditSect.Mode = "New"
         EditSect.ShowDialog(Me)
+        EditSect.Dispose()
     End Sub
 
     ''' <summary>
@@ -91,6 +92,7 @@ Public Class frmSect
         EditSect.Mode = "Edit"
         EditSect.SectName = dg.CurrentRow.Cells("name1").Value.ToString
         EditSect.ShowDialog(Me)
+        EditSect.Dispose()
 
     End Sub
 

@@ -72,5 +72,6 @@ Public Class uc_pzl_item
         fstr = New frmFullStr
         fstr.SetText(Label1.Text, Me.pFontName, Me.pFontSize + 8)
         fstr.ShowDialog()
+        fstr.Dispose()
     End Sub
 End Class

@@ -53,4 +53,28 @@ Public Class EditorTests
         Assert.Equal(2, d.ds.Tables(1).Rows.Count)
         Assert.Equal("火山|火事", String.Join("|", d.ds.Tables(1).Select("parcode=" & CStr(d.ds.Tables(0).Select("kanji='火'")(0)("code"))).Select(Function(r) CStr(r("kanji")))))
     End Sub
+
+    <Fact>
+    Public Sub AFileThatIsNotADictionaryLeavesTheOpenOneAndNewStartsInViewMode()
+        Dim f As New Form1
+        f.ml = LookupTests.NewMl()
+        f.Show()
+        f.tsbNew.PerformClick()
+        AddKanji(f, "日")
+        Dim other As String = TestEnv.TempCopy("sample.mkt")
+        File.WriteAllText(other, File.ReadAllText(other).Replace("MLKanjiTrainer.dict", "other"))
+        TestEnv.OnFileDialog(other)
+        TestEnv.OnForm(Function(o) o.GetType().Name = "MessageBoxForm", Sub(o) o.Close())
+        f.tsbOpen.PerformClick()
+        Assert.True(f.dg.Visible)
+        Assert.Equal(1, f.dg.RowCount)
+        Assert.Equal("日", CStr(f.dg.Rows(0).Cells("kanji").Value))
+
+        ' Enter in the new dictionary after Edit in the old one saves no row.
+        f.tsbEdit.PerformClick()
+        f.tsbNew.PerformClick()
+        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(Keys.Enter)})
+        Assert.Equal(0, f.dg.RowCount)
+        f.Close()
+    End Sub
 End Class

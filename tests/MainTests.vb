@@ -96,6 +96,10 @@ Public Class MainTests
         End Try
         Assert.NotNull(mem.BackgroundImage)
         Assert.Equal(1, f.oDict.ds.Tables(0).Select("kanji='" & mem.Label1.Text & "'").Length)
+        ' The next card disposes the labels of the last one.
+        Dim card As Control = mem.Panel1.Controls(0)
+        TestEnv.Click(mem.PictureBox4)
+        Assert.True(card.IsDisposed)
         TestEnv.Click(mem.PictureBox6)
         Assert.StartsWith("6", mem.Label2.Text)
         f.Hide()
@@ -112,13 +116,10 @@ Public Class MainTests
         Dim other As String = TestEnv.TempCopy("sample.mkt")
         IO.File.WriteAllText(other, IO.File.ReadAllText(other).Replace("MLKanjiTrainer.dict", "other"))
         Dim shown As Boolean = False
-        Dim tm As New Timer With {.Interval = 50}
-        AddHandler tm.Tick, Sub()
-                                For Each o As Form In Application.OpenForms
-                                    If o.GetType().Name = "MessageBoxForm" Then tm.Stop() : shown = True : o.Close() : Exit For
-                                Next
-                            End Sub
-        tm.Start()
+        TestEnv.OnForm(Function(o) o.GetType().Name = "MessageBoxForm", Sub(o)
+                                                                             shown = True
+                                                                             o.Close()
+                                                                         End Sub)
         f.InitTrain(other)
         Assert.True(shown)
         Assert.Equal(file, f.oDict.filename)

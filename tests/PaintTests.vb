@@ -79,6 +79,7 @@ Public Class PaintTests
     Public Sub Mouse_RecordsEachStrokeOnlyWhileButtonIsDownInDrawMode1()
         Dim d As New DrwBox
         d.NewPict()
+        Assert.Equal(New Size(144, 144), d.Size)
         Dim mouse = Sub(ev As String, x As Integer, y As Integer)
                         GetType(Control).GetMethod("OnMouse" + ev, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d.Pict, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
                     End Sub
@@ -91,6 +92,14 @@ Public Class PaintTests
         d.DrawMode = 0
         mouse("Down", 1, 1) : mouse("Move", 9, 9) : mouse("Up", 9, 9)
         Assert.Equal(New Byte() {1, 2, 10, 10, 52, 10, 127, 10}, Convert.FromBase64String(d.EncodeKanji()))
+        ' A slow stroke gives more moves than the last point index's byte holds: it ends at 255.
+        d.DrawMode = 1
+        mouse("Down", 0, 0)
+        For i As Integer = 1 To 300
+            mouse("Move", i Mod 100, 50)
+        Next
+        mouse("Up", 0, 50)
+        Assert.Equal(255, Convert.FromBase64String(d.EncodeKanji())(8))
     End Sub
 
     <Fact>

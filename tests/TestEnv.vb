@@ -39,17 +39,38 @@ Public Module TestEnv
     ''' dialog that the program opens with ShowDialog.
     ''' </summary>
     Public Sub OnDialog(Of T As Form)(ByVal act As Action(Of T))
+        OnForm(Function(frm) TypeOf frm Is T, Sub(frm) act(CType(frm, T)))
+    End Sub
+
+    ''' <summary>
+    ''' The same for the first open form that match takes, such as Mono's own dialog forms, whose
+    ''' types a test cannot name.
+    ''' </summary>
+    Public Sub OnForm(ByVal match As Func(Of Form, Boolean), ByVal act As Action(Of Form))
         Dim tm As New Timer With {.Interval = 50}
         AddHandler tm.Tick, Sub()
                                 For Each frm As Form In Application.OpenForms
-                                    If TypeOf frm Is T AndAlso frm.Visible Then
+                                    If match(frm) AndAlso frm.Visible Then
                                         tm.Stop()
-                                        act(CType(frm, T))
+                                        act(frm)
                                         Exit For
                                     End If
                                 Next
                             End Sub
         tm.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next file dialog with a path, as a user types it and presses Open.
+    ''' </summary>
+    Public Sub OnFileDialog(ByVal file As String)
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        OnForm(Function(frm) frm.GetType().Name = "DialogForm",
+               Sub(frm)
+                   Dim dlg As FileDialog = frm.GetType().GetField("owner", flags).GetValue(frm)
+                   CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dlg), ComboBox).Text = file
+                   CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dlg), Button).PerformClick()
+               End Sub)
     End Sub
 
     ''' <summary>
