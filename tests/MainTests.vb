@@ -113,8 +113,7 @@ Public Class MainTests
     Public Sub AFileThatIsNotADictionaryIsRefusedAndTheOpenOneStays()
         Dim file As String = TestEnv.TempCopy("sample.mkt")
         Dim f As main = TestEnv.NewMain(file)
-        Dim other As String = TestEnv.TempCopy("sample.mkt")
-        IO.File.WriteAllText(other, IO.File.ReadAllText(other).Replace("MLKanjiTrainer.dict", "other"))
+        Dim other As String = TestEnv.NotADictionary()
         Dim shown As Boolean = False
         TestEnv.OnForm(Function(o) o.GetType().Name = "MessageBoxForm", Sub(o)
                                                                              shown = True

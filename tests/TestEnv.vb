@@ -21,6 +21,15 @@ Public Module TestEnv
     End Function
 
     ''' <summary>
+    ''' A temporary copy of the sample dictionary with another codedb, so the program refuses it.
+    ''' </summary>
+    Public Function NotADictionary() As String
+        Dim f As String = TempCopy("sample.mkt")
+        File.WriteAllText(f, File.ReadAllText(f).Replace("MLKanjiTrainer.dict", "other"))
+        Return f
+    End Function
+
+    ''' <summary>
     ''' The main window as the program starts it, with the dictionary file opened for training.
     ''' </summary>
     Public Function NewMain(ByVal dict As String) As main
