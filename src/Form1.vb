@@ -90,7 +90,6 @@ Public Class Form1
     Public Sub SetLang()
         ' Загрузка языка
         Dim windowname As String = Me.Name
-        Dim lngel As LangElement
 
         ' Element "0","0" of this window holds the form title.
         Me.Text = ml.getElement(windowname, "0", "0").text
@@ -103,7 +102,6 @@ Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim ini As IniFile = New IniFile(AppDomain.CurrentDomain.BaseDirectory() + "app.ini")
-        Dim lngel As LangElement
 
         'Загружаем языки
         SetLang()
@@ -276,7 +274,6 @@ Public Class Form1
 
     Sub saveXml()
         Dim sdlg As SaveFileDialog = New SaveFileDialog()
-        Dim fname As String
 
         sdlg.InitialDirectory = AppDomain.CurrentDomain.BaseDirectory() + "dict"
         sdlg.Filter = "mkt files (*.mkt)|*.mkt|All files (*.*)|*.*"
@@ -335,7 +332,6 @@ Public Class Form1
 
     'Сохраняет таблицу в Xml
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSave.Click
-        Dim strFileName As String
         If oDict.filename = "" Then
             saveXml()
         Else
@@ -366,8 +362,6 @@ Public Class Form1
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbOpen.Click
         'Открыть файл в таблицу
         Dim odlg As OpenFileDialog = New OpenFileDialog()
-        Dim fname As String
-        Dim obj As Object
 
         odlg.InitialDirectory = AppDomain.CurrentDomain.BaseDirectory() + "dict"
         odlg.Filter = "mkt files (*.mkt)|*.mkt|All files (*.*)|*.*"
@@ -465,7 +459,6 @@ Public Class Form1
         Dim rowpar() As Data.DataRow
         Dim row As Data.DataRow
         Dim i As Integer
-        Dim sel_ind As Integer
 
         ' delete row
         Try

@@ -114,7 +114,6 @@ Public Class MLClass
         Return dr
     End Function
     Public Sub setText(ByVal frm As String, ByRef cntrl As Control)
-        Dim Tlf As elem
         Dim dr As DataRow
         ' The key order is form, name, "0". With no matching row, the control keeps the text it
         ' already has.
@@ -124,7 +123,6 @@ Public Class MLClass
         End If
     End Sub
     Public Sub setText(ByVal frm As String, ByRef menu As ToolStripMenuItem)
-        Dim Tlf As elem
         Dim dr As DataRow
         dr = ds.Tables(0).Rows.Find({frm, menu.Name, "0"})
         If Not dr Is Nothing Then

@@ -89,7 +89,6 @@ Partial Public Class main
             ' Tables(1) holds the words, as the word count in the About dialog shows. Find uses
             ' the primary key, so the grid's "code" column must hold that key.
             Dim dr As DataRow = oDict.ds.Tables(1).Rows.Find(code)
-            Dim i As Integer = (Me.trn_word.cur_word - 1)
             Me.hint4.Kanji = dr.Item("Kanji").ToString
             Me.hint4.kana = dr.Item("kana").ToString
             Me.hint4.translation = dr.Item("Translation").ToString

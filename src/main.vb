@@ -217,7 +217,7 @@ Partial Public Class main
             ' code1 is looked up as the primary key of Tables(0). The detail panel and group list
             ' follow the grid's current row.
             row = oDict.ds.Tables(0).Rows.Find(vcode)
-            Dim i As Integer = trn.cur_word - 1
+            Dim i As Integer
 
             knj_full.Kanji = row.Item("Kanji").ToString
             knj_full.onread = row.Item("onread").ToString

@@ -207,8 +207,6 @@ Public Class train_choose
         Dim i As Integer
         Dim code As Integer
 
-        Dim msg As String = ""
-
         For i = 0 To ds.Tables(0).Rows.Count - 1
             code = ds.Tables(0).Rows(i).Item("code")
             dr = oDict.ds.Tables(0).Rows.Find(code)

@@ -60,7 +60,7 @@ Public Class uc_pzl_list
         Dim itm As uc_pzl_item
         Dim res As String
         res = ""
-        For i As Integer = 0 To Me.FlowLayoutPanel1.Controls.Count - 1 Step 1
+        For i As Integer = 0 To Me.FlowLayoutPanel1.Controls.Count - 1
             itm = Me.FlowLayoutPanel1.Controls.Item(i)
             If code = itm.Code Then
                 res = itm.Caption
@@ -72,7 +72,7 @@ Public Class uc_pzl_list
     End Function
     Public Sub Hint(ByVal par As Integer)
         Dim itm As uc_pzl_item
-        For i As Integer = 0 To Me.FlowLayoutPanel1.Controls.Count - 1 Step 1
+        For i As Integer = 0 To Me.FlowLayoutPanel1.Controls.Count - 1
             itm = Me.FlowLayoutPanel1.Controls.Item(i)
             If par = itm.Code Then
                 Me.setActiveItemHint(i)
