@@ -208,7 +208,6 @@ Public Class Form1
                 drw1.NewPict()
             End If
             drw1.RefreshPict(0)
-            row1 = Nothing
 
             ' Moving to another row always drops back to view mode, and text typed in the edit
             ' fields is replaced by the new row's values.

@@ -110,8 +110,7 @@ Public Class MLClass
 
     Public Function getListElem(ByVal frm As String) As DataRow()
         ' Rows whose element is '0' are left out.
-        Dim dr As DataRow() = ds.Tables(0).Select("element<>'0' and form='" & frm & "'")
-        Return dr
+        Return ds.Tables(0).Select("element<>'0' and form='" & frm & "'")
     End Function
     Public Sub setText(ByVal frm As String, ByRef cntrl As Control)
         Dim dr As DataRow
@@ -133,15 +132,15 @@ Public Class MLClass
     ''' When no row matches, the elem fields stay Nothing, and callers reading .text get Nothing.
     ''' </summary>
     Public Function getElement(ByVal frm As String, ByVal elem As String, ByVal subelem As String) As MLClass.elem
-        Dim Tlf As New elem
+        Dim result As New elem
         Dim dr As DataRow
         dr = ds.Tables(0).Rows.Find({frm, elem, subelem})
         If Not dr Is Nothing Then
-            Tlf.text = dr.Item("text")
-            Tlf.hint = dr.Item("hint")
-            Tlf.comment = dr.Item("comment")
+            result.text = dr.Item("text")
+            result.hint = dr.Item("hint")
+            result.comment = dr.Item("comment")
         End If
-        Return Tlf
+        Return result
     End Function
     Public Structure elem
         Dim text As String

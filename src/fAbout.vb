@@ -12,7 +12,7 @@ Public Class fAbout
 
     Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
         ' Without the "mailto:" prefix the shell would not open a mail client.
-        System.Diagnostics.Process.Start("mailto:" & LinkLabel2.Text.ToString())
+        System.Diagnostics.Process.Start("mailto:" & LinkLabel2.Text)
     End Sub
 
     Sub SetLang()
@@ -50,7 +50,7 @@ Public Class fAbout
             GetType(System.Reflection.AssemblyCompanyAttribute), False)(0), _
             System.Reflection.AssemblyCompanyAttribute)
 
-        Label4.Text = cmp.Company.ToString
+        Label4.Text = cmp.Company
 
         'Вывод @
         Dim cr As System.Reflection.AssemblyCopyrightAttribute
@@ -58,7 +58,7 @@ Public Class fAbout
             GetType(System.Reflection.AssemblyCopyrightAttribute), False)(0), _
             System.Reflection.AssemblyCopyrightAttribute)
 
-        Label1.Text = CStr(cr.Copyright.ToCharArray)
+        Label1.Text = cr.Copyright
     End Sub
 
 

@@ -51,11 +51,10 @@ Public Class frmMem
             AddHandler ctrl.MouseDown, AddressOf Form_MouseDown
             AddHandler ctrl.MouseMove, AddressOf Form_MouseMove
         Next
-        Dim IniFile As New IniFile(System.AppDomain.CurrentDomain.BaseDirectory & "app.ini")
+        Dim ini As New IniFile(System.AppDomain.CurrentDomain.BaseDirectory & "app.ini")
 
 
-        Dim bgImage As String = ""
-        bgImage = IniFile.GetString("FlashCard", "backimage", "")
+        Dim bgImage As String = ini.GetString("FlashCard", "backimage", "")
 
 
         ' An empty setting keeps the designer background; a path that does not exist falls back to
@@ -77,19 +76,19 @@ Public Class frmMem
 
         ' These ini strings are converted implicitly to the field types, so a non-numeric value
         ' fails here.
-        trn.cnt_init = IniFile.GetString("TestKanji", "kanji_count", "6")
-        trn.err_thr = IniFile.GetString("TestKanji", "error_thr", "25")
-        trn.e_plus = IniFile.GetString("TestKanji", "est_right", "5")
-        trn.e_minus = IniFile.GetString("TestKanji", "est_wrong", "6")
-        trn.thr_est = IniFile.GetString("TestKanji", "study_thr", "20")
-        tm = IniFile.GetString("FlashCard", "interval", "5")
+        trn.cnt_init = ini.GetString("TestKanji", "kanji_count", "6")
+        trn.err_thr = ini.GetString("TestKanji", "error_thr", "25")
+        trn.e_plus = ini.GetString("TestKanji", "est_right", "5")
+        trn.e_minus = ini.GetString("TestKanji", "est_wrong", "6")
+        trn.thr_est = ini.GetString("TestKanji", "study_thr", "20")
+        tm = ini.GetString("FlashCard", "interval", "5")
 
 
         ' ml and oDict must be assigned by the caller before the form loads.
         cSec = ml.getElement("frmMem", "txt01", "0").text
         Label2.Text = tm.ToString + cSec
         ' For example, "80" becomes 0.8.
-        Opacity = IniFile.GetString("FlashCard", "opacity", "80") / 100
+        Opacity = ini.GetString("FlashCard", "opacity", "80") / 100
 
         ' Runs after the trn settings above, because trn.Init depends on them.
         Init()

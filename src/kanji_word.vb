@@ -93,8 +93,7 @@ Public Class kanji_word
         ' The grid is bound through the dataset's first relation on the parent grid's source, so
         ' it lists only the child rows of the parent row currently selected there. Relations(0)
         ' must be the parent-to-word relation.
-        Dim bs2 As BindingSource = New BindingSource(dg3.DataSource, Me.oDict.ds.Relations(0).RelationName)
-        Me.dg.DataSource = bs2
+        Me.dg.DataSource = New BindingSource(dg3.DataSource, Me.oDict.ds.Relations(0).RelationName)
 
         Me.Label4.Text = kanji_symb
 

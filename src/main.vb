@@ -75,9 +75,7 @@ Partial Public Class main
     End Sub
 
     Sub NextChoose()
-        Dim _word As New train_choose.stWord
-
-        _word = trn_chs.getWord()
+        Dim _word As train_choose.stWord = trn_chs.getWord()
         If trn_chs.flagSave Then RefrGrid() : trn_chs.flagSave = False
 
         If _word.kanji = "-" Then

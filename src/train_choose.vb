@@ -66,8 +66,8 @@ Public Class train_choose
         ' Clone copies only the schema; rows are imported below.
         dtClone = oDict.ds.Tables(0).Clone
         ds.Tables.Add(dtClone)
-        ds.Tables(0).Columns.Add("rnd", Type.[GetType]("System.Decimal"))
-        ds.Tables(0).Columns.Add("rnd2", Type.[GetType]("System.Decimal"))
+        ds.Tables(0).Columns.Add("rnd", GetType(Decimal))
+        ds.Tables(0).Columns.Add("rnd2", GetType(Decimal))
 
 
         ' Check and SaveDictEst find rows by code.
