@@ -2,7 +2,7 @@ Public Class uc_pzl_list
     ''' <summary>
     ''' Index of the selected item in FlowLayoutPanel1, or -1 for none.
     ''' </summary>
-    Private code As Integer = -1
+    Private selIndex As Integer = -1
     Public fontname As String
     Public fontsize As Integer = 12
     ''' <summary>
@@ -20,16 +20,16 @@ Public Class uc_pzl_list
     End Property
     Public Property answer() As Integer
         Get
-            Return code
+            Return selIndex
         End Get
         Set(ByVal value As Integer)
             ' Only unhighlights the previous item. Callers highlight the new one.
             Dim itm As uc_pzl_item
-            If code <> -1 Then
-                itm = Me.FlowLayoutPanel1.Controls.Item(code)
+            If selIndex <> -1 Then
+                itm = Me.FlowLayoutPanel1.Controls.Item(selIndex)
                 itm.DoInactive()
             End If
-            code = value
+            selIndex = value
         End Set
     End Property
     Public Sub ShowAnswer(ByVal par As Integer)
@@ -146,7 +146,7 @@ Public Class uc_pzl_list
         FlowLayoutPanel1.Controls.Clear()
         ' Set directly rather than through answer, whose setter would index the emptied
         ' collection.
-        code = -1
+        selIndex = -1
         oth_answer = -1
     End Sub
 
