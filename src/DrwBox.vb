@@ -15,7 +15,7 @@ Public Class DrwBox
 
     Private arrStroke() As Object
     Private arrPnt() As Point
-    Private modeDrw As Byte = 1 '1--- ∂Àﬂ œ≈–≈–»—Œ¬Œ» , 0--- ‘œ
+    Private modeDrw As Byte = 1 '1--- strokes are drawn and recorded, 0--- view only
 
     Private bigPage As Byte = 0 '0---128x128, 1-- 256x128
     Public pfile As String
@@ -106,7 +106,7 @@ Public Class DrwBox
     ''' </summary>
     Public Sub Save(ByVal sfile As String)
         If sfile = "" Then
-            MsgBox("Невозможно сохранить файл", MsgBoxStyle.OkOnly, )
+            MsgBox("Невозможно сохранить файл", MsgBoxStyle.OkOnly)
 
             Exit Sub
         End If
