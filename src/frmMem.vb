@@ -185,7 +185,7 @@ Public Class frmMem
 
         trn.getWord()
 
-        Me.Label1.Text = trn.cur_kanji.a
+        Me.Label1.Text = trn.cur_kanji.kanji
         Dim lastFont As Drawing.Font = Label1.Font
         Label1.Font = New Drawing.Font(oDict.fontname, 48.0!, _
                                        Drawing.FontStyle.Regular, Drawing.GraphicsUnit.Point, _

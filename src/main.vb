@@ -64,11 +64,11 @@ Partial Public Class main
 
         ' "-" from the trainer means nothing is left to train. The placeholder replaces the
         ' exercise and the inputs keep their old contents.
-        If trn_word.cur_kanji.d = "-" Then
+        If trn_word.cur_kanji.kanji = "-" Then
             WrdMode(1)
             Exit Sub
         End If
-        lbExWordKanji.Text = trn_word.cur_kanji.d
+        lbExWordKanji.Text = trn_word.cur_kanji.kanji
         TextKana3.Text = ""
         TextBox6.Text = ""
         TextKana3.Select()
@@ -128,7 +128,7 @@ Partial Public Class main
     End Sub
 
     Sub SetHintWord()
-        hint3.Kanji = trn_word.cur_kanji.d
+        hint3.Kanji = trn_word.cur_kanji.kanji
         hint3.kana = trn_word.cur_kanji.kana
         hint3.translation = trn_word.cur_kanji.translation
         hint3.Visible = True
@@ -282,9 +282,9 @@ Partial Public Class main
         ' item.
         setHint()
         trn.getWord()
-        ' "-" in cur_kanji.a signals that no kanji remain to train.
-        If trn.cur_kanji.a <> "-" Then
-            Label2.Text = trn.cur_kanji.a
+        ' "-" in cur_kanji.kanji signals that no kanji remain to train.
+        If trn.cur_kanji.kanji <> "-" Then
+            Label2.Text = trn.cur_kanji.kanji
             ' An answer box is disabled when the kanji has no such reading or translation, so the
             ' learner is not asked for it.
             If trn.cur_kanji.onread.Trim = "" Then
@@ -899,7 +899,7 @@ Partial Public Class main
     ''' Fills the kanji test's hint with the kanji just answered.
     ''' </summary>
     Sub setHint()
-        hint1.Kanji = trn.cur_kanji.a
+        hint1.Kanji = trn.cur_kanji.kanji
         hint1.onread = trn.cur_kanji.onread
         hint1.kunread = trn.cur_kanji.kunread
         hint1.Translation = trn.cur_kanji.translation
@@ -918,7 +918,7 @@ Partial Public Class main
     ''' Shows the paint test's current kanji with its strokes in hint2.
     ''' </summary>
     Sub ShowPaintHint()
-        hint2.Kanji = trn_paint.cur_kanji.c
+        hint2.Kanji = trn_paint.cur_kanji.kanji
         hint2.onread = trn_paint.cur_kanji.onread
         hint2.kunread = trn_paint.cur_kanji.kunread
         hint2.Translation = trn_paint.cur_kanji.translation

@@ -6,7 +6,7 @@ Imports System.Text
 ''' </summary>
 Public Class trn_kanji
     Public Structure stKanji
-        Dim a As String
+        Dim kanji As String
         Dim onread As String
         Dim kunread As String
         Dim translation As String
@@ -58,11 +58,11 @@ Public Class trn_kanji
             End If
         End If
         If cnt <= 0 Then
-            cur_kanji.a = "-"
+            cur_kanji.kanji = "-"
             Exit Sub
         End If
         Dim r As DataRow = dw(cur_word).Row
-        cur_kanji.a = r("kanji").ToString
+        cur_kanji.kanji = r("kanji").ToString
         cur_kanji.onread = r("onread").ToString
         cur_kanji.kunread = r("kunread").ToString
         cur_kanji.translation = r("translation").ToString
@@ -79,7 +79,7 @@ Public Class trn_kanji
         ok = TestPart(ml, sb, r, "est3", ml.tTransl, transl, cur_kanji.translation, e_plus, e_minus) And ok
         answers += 1
         If Not ok Then wrong += 1
-        Return Page(ml, cur_kanji.a, sb)
+        Return Page(ml, cur_kanji.kanji, sb)
     End Function
 
     ' Shared with the other trainers.

@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class trn_kanji_paint
     Public Structure stKanji
-        Dim c As String
+        Dim kanji As String
         Dim onread As String
         Dim kunread As String
         Dim translation As String
@@ -63,7 +63,7 @@ Public Class trn_kanji_paint
         End If
 
         Dim r As DataRow = dw(cur_word).Row
-        cur_kanji.c = r.Item("kanji").ToString
+        cur_kanji.kanji = r.Item("kanji").ToString
         cur_kanji.onread = r.Item("onread").ToString
         cur_kanji.kunread = r.Item("kunread").ToString
         cur_kanji.translation = r.Item("translation").ToString

@@ -7,7 +7,7 @@ Imports System.Text
 ''' </summary>
 Public Class trn_kanji_word
     Public Structure stWord
-        Dim d As String
+        Dim kanji As String
         Dim kana As String
         Dim translation As String
     End Structure
@@ -39,11 +39,11 @@ Public Class trn_kanji_word
             Init()
         End If
         If cnt <= 0 Then
-            cur_kanji.d = "-"
+            cur_kanji.kanji = "-"
             Exit Sub
         End If
         Dim r As DataRow = dw(cur_word).Row
-        cur_kanji.d = r("kanji").ToString
+        cur_kanji.kanji = r("kanji").ToString
         cur_kanji.kana = r("kana").ToString
         cur_kanji.translation = r("translation").ToString
         cur_word += 1
@@ -53,6 +53,6 @@ Public Class trn_kanji_word
         Dim r As DataRow = dw(cur_word - 1).Row, sb As New StringBuilder
         trn_kanji.TestPart(ml, sb, r, "est1", ml.tKana, kana, cur_kanji.kana, right_answ, wrong_answ)
         trn_kanji.TestPart(ml, sb, r, "est2", ml.tTransl, transl, cur_kanji.translation, right_answ, wrong_answ)
-        Return trn_kanji.Page(ml, cur_kanji.d, sb)
+        Return trn_kanji.Page(ml, cur_kanji.kanji, sb)
     End Function
 End Class

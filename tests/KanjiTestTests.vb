@@ -99,9 +99,9 @@ Public Class KanjiTestTests
         t.thr_est = 5 : t.e_plus = 10
         t.Init()
         t.getWord()
-        Dim first As String = t.cur_kanji.a
+        Dim first As String = t.cur_kanji.kanji
         Answer(t, True)
-        Dim second As String = t.cur_kanji.a
+        Dim second As String = t.cur_kanji.kanji
         Answer(t, False)
         ' 50% wrong is above err_thr 25: the same two kanji again, the learned one too.
         Assert.Equal(2, t.dw.Count)
@@ -111,8 +111,8 @@ Public Class KanjiTestTests
         Answer(t, True)
         Answer(t, True)
         Assert.Equal(1, t.dw.Count)
-        Assert.Equal(second, t.cur_kanji.a)
+        Assert.Equal(second, t.cur_kanji.kanji)
         Answer(t, True)
-        Assert.Equal("-", t.cur_kanji.a)
+        Assert.Equal("-", t.cur_kanji.kanji)
     End Sub
 End Class

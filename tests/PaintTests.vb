@@ -110,7 +110,7 @@ Public Class PaintTests
         t.Init()
         For i As Integer = 1 To 8
             t.getWord()
-            t.SaveRes(t.cur_kanji.c = "日")
+            t.SaveRes(t.cur_kanji.kanji = "日")
         Next
         Assert.False(t.flagSave)
         t.getWord()
@@ -127,12 +127,12 @@ Public Class PaintTests
         t.Init()
         For i As Integer = 1 To 8
             t.getWord()
-            t.SaveRes(t.cur_kanji.c = "日")
+            t.SaveRes(t.cur_kanji.kanji = "日")
         Next
         Dim seen As New List(Of String)
         For i As Integer = 1 To 7
             Assert.NotEqual("-", t.getWord())
-            seen.Add(t.cur_kanji.c)
+            seen.Add(t.cur_kanji.kanji)
             t.SaveRes(True)
         Next
         Assert.Equal(7, seen.Distinct.Count)

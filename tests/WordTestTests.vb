@@ -37,14 +37,14 @@ Public Class WordTestTests
         t.thr_est = 5 : t.right_answ = 10
         t.Init()
         t.getWord()
-        Dim learned As String = t.cur_kanji.d
+        Dim learned As String = t.cur_kanji.kanji
         t.TestWordWB(t.cur_kanji.kana, t.cur_kanji.translation)
         t.getWord()
-        Dim other As String = t.cur_kanji.d
+        Dim other As String = t.cur_kanji.kanji
         t.TestWordWB("x", t.cur_kanji.translation)
         t.getWord()
         Assert.Equal(1, t.dw.Count)
-        Assert.Equal(other, t.cur_kanji.d)
+        Assert.Equal(other, t.cur_kanji.kanji)
         Dim saved As New DictKanji
         saved.XmlToTable(t.FileName)
         Assert.Equal(10, saved.ds.Tables(1).Select("kanji='" & learned & "'")(0)("est1"))
