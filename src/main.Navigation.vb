@@ -64,11 +64,9 @@ Partial Public Class main
         End If
     End Sub
     Public Sub ShowListKanji(ByVal dw As DataView)
-        ' frm is typed as Object, so these properties bind late. If a name is wrong, it fails only
-        ' at run time, when this line executes.
-        Dim frm As Object = New ListKanji()
+        Dim frm As New ListKanji()
         frm.oDict = oDict
-        frm.text = ml.getElement("ListKanji", "0", "0").text
+        frm.Text = ml.getElement("ListKanji", "0", "0").text
         frm.ml = ml
         frm.dw = dw
         frm.ShowDialog(Me)
@@ -155,7 +153,7 @@ Partial Public Class main
 
     Private Sub ToolStripButton1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        Dim frm As Object = New frmChsSect
+        Dim frm As New frmChsSect
         frm.oDict = Me.oDict
         frm.ml = Me.ml
         frm.mode = "Use"

@@ -671,16 +671,14 @@ Partial Public Class main
     End Sub
 
     Private Sub СписокГруппToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
-        ' The form is held as Object, so ml, oDict and mode are bound at run time. A misspelt
-        ' member fails only when the menu is used.
-        Dim f As Object = New frmSect
+        Dim f As New frmSect
         f.ml = ml
         f.oDict = oDict
         f.ShowDialog(Me)
     End Sub
 
     Private Sub ДобавитьКандзиВГруппуToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
-        Dim f As Object = New frmChsSect
+        Dim f As New frmChsSect
         f.oDict = oDict
         f.ml = ml
         f.mode = "Add"
@@ -689,7 +687,7 @@ Partial Public Class main
     End Sub
 
     Private Sub УдалитьКандзиИзГруппыToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
-        Dim f As Object = New frmChsSect
+        Dim f As New frmChsSect
         f.oDict = oDict
         f.ml = ml
         f.mode = "Delete"
@@ -698,7 +696,7 @@ Partial Public Class main
     End Sub
 
     Private Sub Button15_Click(sender As System.Object, e As System.EventArgs)
-        Dim f As Object = New frmChsSect
+        Dim f As New frmChsSect
         f.oDict = oDict
         f.ml = ml
         f.mode = "Use"
