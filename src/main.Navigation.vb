@@ -1,4 +1,3 @@
-Imports Microsoft.VisualBasic.CompilerServices
 Imports System.Xml
 Imports System.IO
 
